@@ -1,0 +1,192 @@
+Imports System.Security.AccessControl
+Imports System.IO
+Imports System.Data.OleDb
+Imports System.Threading
+Imports System.Security.Principal
+Imports System.Net.NetworkInformation
+Imports System.Environment
+Imports System.Security
+Imports System.Windows.Forms
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents WebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZipCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents emailMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PoBxBox As System.Windows.Forms.TextBox
+    Friend WithEvents countybox As System.Windows.Forms.TextBox
+    Friend WithEvents middlenamBox As System.Windows.Forms.TextBox
+    Friend WithEvents Passwrd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsrnameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents usedBox As System.Windows.Forms.CheckBox
+    Friend WithEvents firstdate As System.Windows.Forms.TextBox
+    Friend WithEvents voiceBox As System.Windows.Forms.TextBox
+    Friend WithEvents GoBackMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoForwardMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents loginBton As System.Windows.Forms.Button
+    Friend WithEvents HdeLstsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HidlstsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BaluneTimer As System.Windows.Forms.Timer
+    Friend WithEvents thesetngs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cminpswrd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommonUserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PersonalInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripalterpass As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripalteruser As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewSourceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+   
+    Friend WithEvents spacedfirst As System.Windows.Forms.TextBox
+    Friend WithEvents spacedmiddle As System.Windows.Forms.TextBox
+    Friend WithEvents spacedlast As System.Windows.Forms.TextBox
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PaigePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AbowtMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SorcePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents PageSetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreVueMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents homepageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SiteNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaisteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents Web1 As WebBrowser
+    Friend WithEvents wnvrsn As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents autoLogToolStripMenuItem As ToolStripComboBox
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents FllwToolStripMenuItem As ToolStripComboBox
+
+     Public Sub AllVariables(ByVal tgt As EnvironmentVariableTarget)
+        Dim each_entry As DictionaryEntry
+        Dim key_name As String
+        Dim value As String
+
+
+        For Each each_entry In Environment.GetEnvironmentVariables(tgt)
+            key_name = each_entry.Key
+            value = each_entry.Value
+            If each_entry.Value.Contains("x86".ToString) Then
+                wnvrsn.Text = "32".ToString
+            Else
+                wnvrsn.Text = "64".ToString
+            End If
+        Next each_entry
+
+    End Sub
+    Public Sub wndwtest()
+        Dim str1 As String
+        str1 = Application.StartupPath.ToString
+        If str1.ToString.Contains("x86").ToString = True Then
+            wnvrsn.Text = "64".ToString
+        Else
+            wnvrsn.Text = "32".ToString
+        End If
+
+    End Sub
+
+    Public Sub stprrmissions()
+        Dim pth As String = "C:\Program Files\AutoLogger"
+        If wnvrsn.Text.ToString = "64".ToString Then
+            pth = "C:\Program Files (x86)\AutoLogger"
+
+        End If
+        Dim Folder As New DirectoryInfo(pth.ToString) '<-- This must be the EXACT pathway of the file.
+        Dim dirSecurity As New DirectorySecurity(pth, AccessControlSections.All)
+
+
+        '<-- Gets all AccessControl
+        dirSecurity.AddAccessRule(New FileSystemAccessRule("Users", FileSystemRights.FullControl, InheritanceFlags.ContainerInherit Or _
+                                                           InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
+        Folder.SetAccessControl(dirSecurity)
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        wndwtest()
+        stprrmissions()
+        checkDeviceType()
+        getieversn()
+
+        Web1.Width = Me.Width - 16
+        Web1.Height = Me.Height - 62
+        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Links.txt") Then
+            File.Create("C:\Program Files\AutoLogger\Links.txt").Close()
+        End If
+        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Passwords.txt") Then
+            File.Create("C:\Program Files\AutoLogger\Passwords.txt").Close()
+        End If
+        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Sites.txt") Then
+            File.Create("C:\Program Files\AutoLogger\Sites.txt").Close()
+        End If
+        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Usernames.txt") Then
+            File.Create("C:\Program Files\AutoLogger\Usernames.txt").Close()
+        End If
+
+        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Links.txt") Then
+            File.Create("C:\Program Files (x86)\AutoLogger\Links.txt").Close()
+        End If
+        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Passwords.txt") Then
+            File.Create("C:\Program Files (x86)\AutoLogger\Passwords.txt").Close()
+        End If
+        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Sites.txt") Then
+            File.Create("C:\Program Files (x86)\AutoLogger\Sites.txt").Close()
+        End If
+        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Usernames.txt") Then
+            File.Create("C:\Program Files (x86)\AutoLogger\Usernames.txt").Close()
+        End If
+        loadlinks()
+        loadpasswords()
+        loadsites()
+        loadusernames()
+        commonpassword()
+        commonusername()
+        getapartmentnumber()
+        getcity()
+        getcountry()
+        getemail()
+        getfirstname()
+        getmidlname()
+        getlastname()
+        getphonenumber()
+        getstreetone()
+        getpobox()
+        getstate()
+        getwebite()
+        getcounty()
+        getzip()
+        voiceBox.Text = "Welcome            to                  auto logger  " + FirstNameBox.Text
+
+        Thread.Sleep(2000)
+
+    End Sub
+
+    Sub checkDeviceType()
+        Try
+            Dim powStatus As PowerStatus = SystemInformation.PowerStatus
+            Dim devType As String = powStatus.BatteryChargeStatus.ToString
+            Const noBatt As String = "NoSystemBattery"
+
+            If devType = noBatt Then
+
+            Else
+                Me.WindowState = FormWindowState.Normal
+            End If
+        Catch ex As Exception
+            Err.Clear()
+
+        End Try
+    End Sub
+
+End Class
