@@ -103,7 +103,12 @@ Partial Public Class Form1
 
         End If
         Dim Folder As New DirectoryInfo(pth.ToString) '<-- This must be the EXACT pathway of the file.
-        Dim dirSecurity As New DirectorySecurity(pth, AccessControlSections.All)
+        Dim dirSecurity As DirectorySecurity
+        Try
+            dirSecurity = New DirectorySecurity(pth, AccessControlSections.All)
+        Catch ex As PlatformNotSupportedException
+            Exit Sub ' No Windows folder rights here (Mono on Linux), so there are none to set.
+        End Try
 
 
         '<-- Gets all AccessControl
@@ -187,6 +192,27 @@ Partial Public Class Form1
             Err.Clear()
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Web1 renders as the installed Internet Explorer only when this exe is listed under
+    ''' FEATURE_BROWSER_EMULATION; otherwise it stays in IE7 mode. With no IE key nothing changes.
+    ''' </summary>
+    Sub getieversn()
+        Dim ieKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Microsoft\\Internet Explorer", False)
+        If ieKey Is Nothing Then
+            Exit Sub
+        End If
+        ' svcVersion holds the real version from IE 10 on, where Version stays at 9.
+        Dim ieversn As String = ieKey.GetValue("svcVersion", ieKey.GetValue("Version", "0")).ToString
+        ieKey.Close()
+        Dim emulation As Integer = Val(Split(ieversn, ".")(0)) * 1000
+        If emulation = 0 Then
+            Exit Sub
+        End If
+        Dim emuKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\\Microsoft\\Internet Explorer\\Main\\FeatureControl\\FEATURE_BROWSER_EMULATION")
+        emuKey.SetValue(Path.GetFileName(Application.ExecutablePath), emulation, Microsoft.Win32.RegistryValueKind.DWord)
+        emuKey.Close()
     End Sub
 
 End Class

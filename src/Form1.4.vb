@@ -218,7 +218,7 @@ ErrHandler:
         key.SetValue("Password", ToolStripalterpass.Text.ToString)
         key.Close()
         If ToolStripalterpass.Text <> "" Then
-            voiceBox.Text = "Common password has been set to " & ToolStripalteruser.Text.ToString
+            voiceBox.Text = "Common password has been set to " & ToolStripalterpass.Text.ToString
         End If
         If ToolStripalterpass.Text = "" Then
             voiceBox.Text = "Common password has been set to nothing"
@@ -525,8 +525,8 @@ ErrHandler:
 
     End Sub
     ''' <summary>
-    ''' Unlike commonpassword, this does not clear cminpswrd first, so a missing value keeps
-    ''' whatever text was already there.
+    ''' Unlike commonpassword, this does not clear ToolStripalteruser first, so a missing value
+    ''' keeps whatever text was already there.
     ''' </summary>
     Public Sub commonusername()
         Dim theuser As String
@@ -544,7 +544,7 @@ ErrHandler:
             Exit Sub
         End If
 
-        cminpswrd.Text = theuser.ToString
+        ToolStripalteruser.Text = theuser.ToString
 
     End Sub
 
@@ -601,7 +601,7 @@ ErrHandler:
         conf.thelink.Text = Web1.Document.Url.ToString
     End Sub
 
-    Private Sub renameuser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub renameuser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserNameToolStripMenuItem.Click
         If recorduser.SelectedIndex = -1 Then
             MsgBox("No Username selected for edit.")
             Exit Sub
@@ -615,7 +615,7 @@ ErrHandler:
         currentin.Text = "AutoLogger Username Reset"
     End Sub
 
-    Private Sub renamesites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub renamesites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SiteNameToolStripMenuItem.Click
 
         If recordsite.SelectedIndex = -1 Then
             MsgBox("No Site name selected for edit.")
@@ -785,7 +785,7 @@ ErrHandler:
     ''' Further edits while the timer runs do not restart the count. The save therefore falls 30
     ''' ticks after the first change, not the last.
     ''' </summary>
-    Private Sub txtpassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtpassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripalterpass.TextChanged
         If passwdTimer.Enabled = True Then
             Exit Sub
         End If
@@ -794,7 +794,7 @@ ErrHandler:
         passwdTimer.Start()
     End Sub
 
-    Private Sub txtuser_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtuser_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripalteruser.TextChanged
         If usrTimer.Enabled = True Then
             Exit Sub
         End If
@@ -1025,6 +1025,44 @@ ErrHandler:
             Exit Sub
         End If
         LastnameBox.Text = nameoffamily.ToString
+    End Sub
+
+    Public Sub getmidlname()
+        Dim middlename As String
+
+        'tests to see if key exists 
+        Dim key As RegistryKey
+        key = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", False)
+
+        If key Is Nothing Then
+            Exit Sub
+        End If
+
+        middlename = key.GetValue("Middle Name", 0).ToString
+        key.Close()
+        If middlename.ToString = "0".ToString Then
+            Exit Sub
+        End If
+        middlenamBox.Text = middlename.ToString
+    End Sub
+
+    Public Sub getcounty()
+        Dim countydata As String
+
+        'tests to see if key exists 
+        Dim key As RegistryKey
+        key = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", False)
+
+        If key Is Nothing Then
+            Exit Sub
+        End If
+
+        countydata = key.GetValue("County", 0).ToString
+        key.Close()
+        If countydata.ToString = "0".ToString Then
+            Exit Sub
+        End If
+        countybox.Text = countydata.ToString
     End Sub
 
 End Class

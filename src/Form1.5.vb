@@ -40,6 +40,9 @@ Partial Public Class Form1
 
             voiceBox.Text = "Moving to site " & recordsite.Text.ToString
             filltherest()
+            If AutoLogin.Checked Then
+                pageTimer.Start()
+            End If
 
         End If
 
@@ -157,6 +160,25 @@ Partial Public Class Form1
     Public Sub nagload()
         Dim aForm0 As New Nag
         Nag.Show()
+    End Sub
+
+    ''' <summary>
+    ''' crypto.saveinfo writes the registered name as loguser once the right code is entered. With
+    ''' it present paidbox is checked; without it the unregistered reminder is shown and the trial
+    ''' rules in txtTime_TextChanged apply.
+    ''' </summary>
+    Public Sub checkforuser()
+        Dim regUserKey As RegistryKey
+        regUserKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Username", False)
+        If regUserKey IsNot Nothing Then
+            localregval.Text = regUserKey.GetValue("loguser", "").ToString
+            regUserKey.Close()
+        End If
+        If localregval.Text <> "" Then
+            paidbox.CheckState = CheckState.Checked
+        Else
+            nagload()
+        End If
     End Sub
 
     Private Sub txtTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTime.TextChanged
@@ -322,6 +344,15 @@ Partial Public Class Form1
 
         Dim nValue2 = nValue1 + 1
         txtTime.Text = CType(nValue2, String)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps currentIEBox on the address of the page shown in Web1; DataEntry.addsitename reads it.
+    ''' </summary>
+    Private Sub DetectIEtimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetectIEtimer.Tick
+        If Web1.Url IsNot Nothing Then
+            currentIEBox.Text = Web1.Url.ToString
+        End If
     End Sub
 
     Private Sub OrderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrderToolStripMenuItem.Click

@@ -290,7 +290,7 @@ Partial Public Class Form1
 
         ' A non-empty common password takes precedence over the selected site's password.
         If ToolStripalterpass.Text <> "" Then
-            Clipboard.SetText(ToolStripalterpass.ToString)
+            Clipboard.SetText(ToolStripalterpass.Text)
             Application.DoEvents()
             SendKeys.Send("+{INSERT}")
             voiceBox.Text = "common password " & ToolStripalterpass.Text.ToString
@@ -469,6 +469,22 @@ erroroccured:
         oVoice = Nothing
 
     End Sub
+    Private Sub StatMenuItem_Click(sender As Object, e As EventArgs) Handles StatMenuItem.Click
+        If StateBox.Text = "" Then
+            voiceBox.Text = "State data has not been saved yet."
+            MsgBox("State data has not been saved yet.")
+            Exit Sub
+        End If
+        Clipboard.SetText(StateBox.Text.ToString)
+        SendKeys.Send("+{INSERT}")
+        voiceBox.Text = StateBox.Text.ToString
+    End Sub
+    Private Sub PaisteMenuItem_Click(sender As Object, e As EventArgs) Handles PaisteMenuItem.Click
+        SendKeys.Send("+{INSERT}")
+    End Sub
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
     Private Sub GoBackMenuItem_Click(sender As Object, e As EventArgs) Handles GoBackMenuItem.Click
         Web1.GoBack()
     End Sub
@@ -483,6 +499,57 @@ erroroccured:
     End Sub
     Private Sub loginBton_Click(sender As Object, e As EventArgs) Handles loginBton.Click
         enterlogin()
+    End Sub
+    ''' <summary>
+    ''' Writes the selected site's user name and password into the page's log-in inputs and submits
+    ''' the page. A common user name or password set under Settings is used instead of the site's.
+    ''' User name inputs are matched by name, then by id, as filltherest does; password inputs by
+    ''' their type.
+    ''' </summary>
+    Public Sub enterlogin()
+        If recorduser.SelectedIndex = -1 And ToolStripalteruser.Text = "" And ToolStripalterpass.Text = "" Then
+            voiceBox.Text = "Click on a site first to log in to it"
+            MsgBox("Click on a site first to log in to it.")
+            Exit Sub
+        End If
+        Dim loginuser As String = ToolStripalteruser.Text
+        Dim loginpass As String = ToolStripalterpass.Text
+        If loginuser = "" And recorduser.SelectedIndex <> -1 Then
+            loginuser = recorduser.Items(recorduser.SelectedIndex).ToString
+        End If
+        If loginpass = "" And recordpassword.SelectedIndex <> -1 Then
+            loginpass = recordpassword.Items(recordpassword.SelectedIndex).ToString
+        End If
+        Dim usernames() As String = {"username", "Username", "UserName", "USERNAME", "user_name", "userName", "user", "User", "userid", "userId", "login", "Login", "loginname", "email", "Email"}
+        Dim elementID As String
+        For Each element As HtmlElement In Web1.Document.GetElementsByTagName("input")
+            elementID = element.GetAttribute("name").ToString
+            If Array.IndexOf(usernames, elementID) = -1 Then
+                elementID = element.GetAttribute("id").ToString
+            End If
+            If Array.IndexOf(usernames, elementID) <> -1 Then
+                Web1.Document.All(elementID).SetAttribute("VALUE", loginuser)
+            End If
+            If element.GetAttribute("type").ToLower = "password" Then
+                element.SetAttribute("VALUE", loginpass)
+            End If
+        Next
+        clicksubmitbutton.PerformClick()
+    End Sub
+    Private Sub clicksubmitbutton_Click(sender As Object, e As EventArgs) Handles clicksubmitbutton.Click
+        For Each element As HtmlElement In Web1.Document.GetElementsByTagName("input")
+            If element.GetAttribute("type").ToLower = "submit" Then
+                element.InvokeMember("CLICK")
+                Exit Sub
+            End If
+        Next
+        Dim buttons As HtmlElementCollection = Web1.Document.GetElementsByTagName("button")
+        If buttons.Count > 0 Then
+            buttons(0).InvokeMember("CLICK")
+        End If
+    End Sub
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        filltherest()
     End Sub
     Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
         If recordlink.Visible = False Then
@@ -517,10 +584,10 @@ erroroccured:
         recordpassword.Items.Clear()
         recorduser.Items.Clear()
 
-        sitetext()
-        linkstext()
-        usertext()
-        passwordtext()
+        loadsites()
+        loadlinks()
+        loadusernames()
+        loadpasswords()
     End Sub
 
     Private Sub HdeLstsMenuItem_Click(sender As Object, e As EventArgs) Handles HdeLstsMenuItem.Click
@@ -609,6 +676,12 @@ erroroccured:
 
     Private Sub followCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles followCheckBox.CheckedChanged
 
+    End Sub
+    Private Sub FllwToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FllwToolStripMenuItem.Click, FllwToolStripMenuItem.SelectedIndexChanged
+        followCheckBox.Checked = (FllwToolStripMenuItem.Text = "On")
+    End Sub
+    Private Sub autoLogToolStripMenuItem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles autoLogToolStripMenuItem.SelectedIndexChanged
+        AutoLogin.Checked = (autoLogToolStripMenuItem.Text = "On")
     End Sub
     Private Sub fonterbox_SelectedIndexChanged(sender As Object, e As EventArgs)
 
@@ -703,8 +776,16 @@ erroroccured:
     Private Sub SorcePrintMenuItem_Click(sender As Object, e As EventArgs) Handles SorcePrintMenuItem.Click
 
         Dim myhtml As String = Web1.DocumentText
-
-        Print(myhtml.ToString)
+        Dim sourcedoc As New Printing.PrintDocument
+        ' Each page takes what fits in its margins and leaves the rest for the next page.
+        AddHandler sourcedoc.PrintPage, Sub(ps As Object, pe As Printing.PrintPageEventArgs)
+                                            Dim fitted, lines As Integer
+                                            pe.Graphics.MeasureString(myhtml, Font, pe.MarginBounds.Size, StringFormat.GenericTypographic, fitted, lines)
+                                            pe.Graphics.DrawString(myhtml, Font, Brushes.Black, pe.MarginBounds, StringFormat.GenericTypographic)
+                                            myhtml = myhtml.Substring(fitted)
+                                            pe.HasMorePages = myhtml.Length > 0
+                                        End Sub
+        sourcedoc.Print()
     End Sub
     Private Sub PageSetMenuItem_Click(sender As Object, e As EventArgs) Handles PageSetMenuItem.Click
         Web1.ShowPageSetupDialog()
