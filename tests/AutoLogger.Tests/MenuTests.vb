@@ -1,0 +1,127 @@
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class MenuTests
+    Private Shared Function StartWithSites() As AutoLogger.Form1
+        WriteList("Sites", "alpha", "beta")
+        WriteList("Links", "http://127.0.0.1/a", "http://127.0.0.1/b")
+        WriteList("Usernames", "ann", "bob")
+        WriteList("Passwords", "pa", "pb")
+        Dim main = StartForm1()
+        main.txtTime.Text = "6"
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub ShowListsReloadsTheListsAndKeepsTheFiles()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   main.HidlstsToolStripMenuItem.PerformClick()
+                   main.ToolStripMenuItem9.PerformClick()
+                   Assert.True(main.recordsite.Visible)
+                   Assert.Equal({"alpha", "beta"}, main.recordsite.Items.Cast(Of String))
+                   Assert.Equal({"pa", "pb"}, main.recordpassword.Items.Cast(Of String))
+                   Assert.Equal({"alpha", "beta"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
+                   Assert.Equal({"pa", "pb"}, File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommonPasswordIsSavedAfterThirtyTicksAndPastedByThePasswordItem()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   main.ToolStripalterpass.Text = "s3cret"
+                   Assert.True(main.passwdTimer.Enabled)
+                   main.passwdtxtime.Text = "30"
+                   Assert.False(main.passwdTimer.Enabled)
+                   Using key = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Login")
+                       Assert.Equal("s3cret", key.GetValue("Password"))
+                   End Using
+                   Assert.Contains("Common password has been set to s3cret", Spoken.ToString)
+                   main.recordsite.SelectedIndex = 1
+                   main.Passwrd.PerformClick()
+                   Assert.Equal("s3cret", Clipboard.GetText())
+                   Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\AutoLogger\\Login")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavedCommonUserNameFillsItsBoxAtLoad()
+        UI.Run(Sub()
+                   Using key = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Login")
+                       key.SetValue("Username", "joe")
+                   End Using
+                   Dim main = StartForm1()
+                   Assert.Equal("joe", main.ToolStripalteruser.Text)
+                   Assert.Equal("Common Password", main.cminpswrd.Text)
+                   ' Typing in the box starts the count to saving it.
+                   main.usrTimer.Stop()
+                   main.ToolStripalteruser.Text = "jo"
+                   Assert.True(main.usrTimer.Enabled)
+                   Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\AutoLogger\\Login")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PasteItemsCopyTheSavedFieldOrTheSelectedSitesPassword()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   main.recordsite.SelectedIndex = 1
+                   main.Passwrd.PerformClick()
+                   Assert.Equal("pb", Clipboard.GetText())
+                   main.StateBox.Text = "California"
+                   main.StatMenuItem.PerformClick()
+                   Assert.Equal("California", Clipboard.GetText())
+                   main.StateBox.Text = ""
+                   Assert.Contains("State data has not been saved yet", Answer(Sub() main.StatMenuItem.PerformClick()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsCombosSetAutoLoginAndFollowPage()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   main.autoLogToolStripMenuItem.SelectedItem = "On"
+                   Assert.True(main.AutoLogin.Checked)
+                   Assert.False(main.manualbox.Checked)
+                   main.autoLogToolStripMenuItem.SelectedItem = "Off"
+                   Assert.False(main.AutoLogin.Checked)
+                   main.FllwToolStripMenuItem.SelectedItem = "On"
+                   Assert.True(main.followCheckBox.Checked)
+                   main.FllwToolStripMenuItem.SelectedItem = "Off"
+                   Assert.False(main.followCheckBox.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditMenuRenamesTheSelectedSiteAndUserName()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   Assert.Contains("No Site name selected", Answer(Sub() main.SiteNameToolStripMenuItem.PerformClick()))
+                   main.recordsite.SelectedIndex = 0
+                   main.SiteNameToolStripMenuItem.PerformClick()
+                   Dim reset = Application.OpenForms.OfType(Of AutoLogger.ResetUsername).Single()
+                   Assert.Equal("AutoLogger Site Name Reset", reset.Text)
+                   reset.newuserbox.Text = "gamma"
+                   reset.Button1.PerformClick()
+                   Assert.Equal({"gamma", "beta"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
+                   reset.Dispose()
+                   main.recordsite.SelectedIndex = 0
+                   main.UserNameToolStripMenuItem.PerformClick()
+                   reset = Application.OpenForms.OfType(Of AutoLogger.ResetUsername).Single()
+                   Assert.Equal("ann", reset.currentuserBox.Text)
+                   reset.newuserbox.Text = "cat"
+                   reset.Button1.PerformClick()
+                   Assert.Equal({"cat", "bob"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheProgram()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   main.ExitToolStripMenuItem.PerformClick()
+                   Assert.True(main.IsDisposed)
+               End Sub)
+    End Sub
+End Class
