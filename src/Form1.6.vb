@@ -776,14 +776,16 @@ erroroccured:
     Private Sub SorcePrintMenuItem_Click(sender As Object, e As EventArgs) Handles SorcePrintMenuItem.Click
 
         Dim myhtml As String = Web1.DocumentText
+        Dim sourcelines As New Queue(Of String)(Split(myhtml, vbLf))
         Dim sourcedoc As New Printing.PrintDocument
-        ' Each page takes what fits in its margins and leaves the rest for the next page.
+        ' Line by line, as Printer.Print did; the lines that do not fit go on the next page.
         AddHandler sourcedoc.PrintPage, Sub(ps As Object, pe As Printing.PrintPageEventArgs)
-                                            Dim fitted, lines As Integer
-                                            pe.Graphics.MeasureString(myhtml, Font, pe.MarginBounds.Size, StringFormat.GenericTypographic, fitted, lines)
-                                            pe.Graphics.DrawString(myhtml, Font, Brushes.Black, pe.MarginBounds, StringFormat.GenericTypographic)
-                                            myhtml = myhtml.Substring(fitted)
-                                            pe.HasMorePages = myhtml.Length > 0
+                                            Dim y As Single = pe.MarginBounds.Top
+                                            While sourcelines.Count > 0 AndAlso y + Font.GetHeight(pe.Graphics) <= pe.MarginBounds.Bottom
+                                                pe.Graphics.DrawString(sourcelines.Dequeue().TrimEnd(ControlChars.Cr), Font, Brushes.Black, pe.MarginBounds.Left, y)
+                                                y += Font.GetHeight(pe.Graphics)
+                                            End While
+                                            pe.HasMorePages = sourcelines.Count > 0
                                         End Sub
         sourcedoc.Print()
     End Sub

@@ -104,3 +104,23 @@ Public Class BrowserTests
                End Sub)
     End Sub
 End Class
+
+Public Class PrintTests
+    ''' <summary>Needs the default printer to be cups-pdf, as .ci/run sets it up; it writes to ~/PDF of the printing user.</summary>
+    <Fact>
+    Public Sub PrintSourceSendsThePagesHtmlToThePrinter()
+        UI.Run(Sub()
+                   Dim pdfs = Function() If(IO.Directory.Exists("/root/PDF"), IO.Directory.GetFiles("/root/PDF", "*.pdf").Length, 0)
+                   Dim before = pdfs()
+                   WriteList("Sites")
+                   WriteList("Links")
+                   WriteList("Usernames")
+                   WriteList("Passwords")
+                   Dim main = StartForm1()
+                   main.txtTime.Text = "6"
+                   Visit(main, WritePage("source.html", "<html><head><title>Printed source</title></head>" & String.Join(vbLf, Enumerable.Range(1, 80).Select(Function(n) "<p>Line " & n & "</p>")) & "</html>"))
+                   main.SorcePrintMenuItem.PerformClick()
+                   Assert.True(WaitFor(Function() pdfs() > before, 20), "no PDF came out of the printer")
+               End Sub)
+    End Sub
+End Class
