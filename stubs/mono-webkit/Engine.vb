@@ -18,7 +18,6 @@ Namespace Mono.WebKit
         Implements INavigation
 
         Private Const Blank As String = "<html><head></head><body></body></html>"
-        Private Shared ReadOnly Cookies As New CookieContainer()
 
         Private ui As System.Windows.Forms.Control
         Private sync As SynchronizationContext
@@ -196,7 +195,6 @@ Namespace Mono.WebKit
             If u.IsFile Then Return File.ReadAllText(u.LocalPath)
             Dim rq = DirectCast(WebRequest.Create(u), HttpWebRequest)
             rq.Timeout = 20000
-            rq.CookieContainer = Cookies
             rq.UserAgent = "Mozilla/4.0 (compatible; MSIE 7.0; mono-webkit)"
             If body IsNot Nothing Then
                 Dim b = Encoding.UTF8.GetBytes(body)

@@ -301,17 +301,11 @@ Namespace Mono.WebKit
             End If
         End Sub
 
-        ' A click on n: a checkbox toggles, a radio checks, the onclick handlers of n, its
+        ' A click on n: a checkbox toggles, the onclick handlers of n, its
         ' ancestors and the document run, and a submit input or button submits its form.
         Public Sub Click(n As Node)
             Dim t = n.Val("type").ToLowerInvariant()
             If n.Tag = "input" AndAlso t = "checkbox" Then n.Flag("checked", Not n.Has("checked"))
-            If n.Tag = "input" AndAlso t = "radio" Then
-                For Each r In If(n.Ancestor("form"), Root).Descendants()
-                    If r.Tag = "input" AndAlso r.Val("type").ToLowerInvariant() = "radio" AndAlso r.Val("name") = n.Val("name") Then r.Flag("checked", False)
-                Next
-                n.Flag("checked", True)
-            End If
             Dim x = n
             While x IsNot Nothing
                 Fire(x.Listeners, New El(Me, x))
