@@ -781,9 +781,10 @@ erroroccured:
         ' Line by line, as Printer.Print did; the lines that do not fit go on the next page.
         AddHandler sourcedoc.PrintPage, Sub(ps As Object, pe As Printing.PrintPageEventArgs)
                                             Dim y As Single = pe.MarginBounds.Top
-                                            While sourcelines.Count > 0 AndAlso y + Font.GetHeight(pe.Graphics) <= pe.MarginBounds.Bottom
+                                            Dim lineheight As Single = Font.GetHeight(pe.Graphics)
+                                            While sourcelines.Count > 0 AndAlso y + lineheight <= pe.MarginBounds.Bottom
                                                 pe.Graphics.DrawString(sourcelines.Dequeue().TrimEnd(ControlChars.Cr), Font, Brushes.Black, pe.MarginBounds.Left, y)
-                                                y += Font.GetHeight(pe.Graphics)
+                                                y += lineheight
                                             End While
                                             pe.HasMorePages = sourcelines.Count > 0
                                         End Sub

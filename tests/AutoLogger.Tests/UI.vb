@@ -18,7 +18,8 @@ Public Module UI
 
     Private Function StartThread() As Thread
         ' A fresh registry: no saved personal info, and the tests run as an unregistered user.
-        If Directory.Exists(Environment.GetEnvironmentVariable("HOME") & "/.mono") Then Directory.Delete(Environment.GetEnvironmentVariable("HOME") & "/.mono", True)
+        Dim monoHome = Environment.GetEnvironmentVariable("HOME") & "/.mono"
+        If Directory.Exists(monoHome) Then Directory.Delete(monoHome, True)
         Dim t As New Thread(Sub()
                                 For Each job In work.GetConsumingEnumerable()
                                     job()
