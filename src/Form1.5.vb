@@ -207,6 +207,10 @@ Partial Public Class Form1
 
         If num = 6 Then
             Me.Enabled = True
+            ' Mono leaves the window of a form run by an ApplicationContext disabled for input, so
+            ' every click would reach Form1 itself; enable it there too (no such type on .NET).
+            Dim xplatUI = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+            If xplatUI IsNot Nothing Then xplatUI.GetMethod("EnableWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {Handle, True})
         End If
 
         If num >= 25 And paidbox.CheckState = CheckState.Checked Then

@@ -41,14 +41,26 @@ Public Class Form1Tests
     <Fact>
     Public Sub TrialClockChecksRegistrationAndEnablesTheWindow()
         UI.Run(Sub()
-                   Dim main = StartForm1()
-                   Assert.False(main.Enabled)
-                   main.txtTime.Text = "3"
+                   ' Run as the program's start runs it, under an ApplicationContext.
+                   Dim main = AutoLogger.My.MyProject.Forms.Form1
+                   Dim startedEnabled, nagShown, windowTakesInput As Boolean
+                   AddHandler main.Shown, Sub()
+                                              main.Timer1.Stop()
+                                              startedEnabled = main.Enabled
+                                              main.txtTime.Text = "3"
+                                              nagShown = Application.OpenForms.OfType(Of AutoLogger.Nag).Any()
+                                              main.txtTime.Text = "6"
+                                              ' Mono's own record of whether the X window takes mouse input.
+                                              Dim hwnd = GetType(Form).Assembly.GetType("System.Windows.Forms.Hwnd").GetMethod("ObjectFromHandle").Invoke(Nothing, {main.Handle})
+                                              windowTakesInput = main.Enabled AndAlso CBool(hwnd.GetType().GetProperty("Enabled").GetValue(hwnd))
+                                              main.Close()
+                                          End Sub
+                   Application.Run(New ApplicationContext(main))
+                   Assert.False(startedEnabled)
                    Assert.Equal(CheckState.Unchecked, main.paidbox.CheckState)
                    Assert.Equal("", main.localregval.Text)
-                   Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is AutoLogger.Nag)
-                   main.txtTime.Text = "6"
-                   Assert.True(main.Enabled)
+                   Assert.True(nagShown)
+                   Assert.True(windowTakesInput)
                End Sub)
     End Sub
 
