@@ -86,8 +86,10 @@ Namespace Mono.WebKit
             Go("about:blank")
         End Sub
 
+        ' Mono's WebBrowser.Refresh is this Reload, and Mono calls Refresh to repaint the control
+        ' whenever it is enabled again (after each message box). Nothing is drawn here, so a reload
+        ' would only fetch the page again and send a posted form once more: it loads nothing.
         Public Sub Reload() Implements INavigation.Reload
-            If Not Jump(pos) Then Go(page.Url)
         End Sub
 
         Public Sub Reload(opt As ReloadOption) Implements INavigation.Reload

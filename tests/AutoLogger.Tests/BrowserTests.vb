@@ -92,6 +92,25 @@ Public Class BrowserTests
     End Sub
 
     <Fact>
+    Public Sub MessageBoxAfterLogInNeitherReloadsNorPostsAgain()
+        UI.Run(Sub()
+                   Using server As New PageServer(LogIn)
+                       Dim main = StartWithSites(server.Url)
+                       main.recordsite.SelectedIndex = 0
+                       Visit(main, server.Url)
+                       main.loginBton.PerformClick()
+                       Assert.True(WaitFor(Function() server.Received.Count = 2 AndAlso main.Web1.ReadyState = WebBrowserReadyState.Complete))
+                       Dim loads = 0
+                       AddHandler main.Web1.DocumentCompleted, Sub() loads += 1
+                       Assert.Contains("Url Location", Answer(Sub() main.LocationToolStripMenuItem.PerformClick()))
+                       WaitFor(Function() loads > 0, 2)
+                       Assert.Equal(0, loads)
+                       Assert.Equal({"GET / ", "POST /login username=ann&pw=pa"}, server.Received)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AutoLoginLogsInOnceTheSelectedSitesPageHasLoaded()
         UI.Run(Sub()
                    Using server As New PageServer(LogIn)
