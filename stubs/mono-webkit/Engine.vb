@@ -35,6 +35,8 @@ Namespace Mono.WebKit
         Public Function Load(handle As IntPtr, width As Integer, height As Integer) As Boolean
             ui = System.Windows.Forms.Control.FromHandle(handle)
             sync = SynchronizationContext.Current
+            ' .NET starts WebBrowser.AllowNavigation True; Mono leaves it False and never reads it.
+            If TypeOf ui Is System.Windows.Forms.WebBrowser Then DirectCast(ui, System.Windows.Forms.WebBrowser).AllowNavigation = True
             Return True
         End Function
 
@@ -132,6 +134,8 @@ Namespace Mono.WebKit
         ' Starts a load: LoadStarted now; the page is fetched on a worker thread and the rest of
         ' the events follow on the UI thread. index < 0 adds a history entry, else reloads that one.
         Private Sub Start(url As String, body As String, index As Integer)
+            ' As on .NET, AllowNavigation = False keeps the page that is shown.
+            If TypeOf ui Is System.Windows.Forms.WebBrowser AndAlso Not DirectCast(ui, System.Windows.Forms.WebBrowser).AllowNavigation Then Return
             url = Absolute(url)
             Dim e As New LoadStartedEventArgs(url, "")
             CType(Handler("LoadStarted"), LoadStartedEventHandler)?.Invoke(Sender, e)

@@ -65,6 +65,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub TrialEndSendsAnUnregisteredUserToTheOrderPageAndStopsTheBrowser()
+        UI.Run(Sub()
+                   Dim main = StartForm1()
+                   main.txtTime.Text = "6"
+                   Dim sentTo As New List(Of String)
+                   AddHandler main.Web1.Navigating, Sub(s, e) sentTo.Add(e.Url.ToString)
+                   main.txtTime.Text = "895"
+                   Assert.Contains("Time for Autologger has expired. Please register online to continue.", Spoken.ToString)
+                   main.txtTime.Text = "896"
+                   Assert.Equal({"http://www.ixravosoftware.com/autologger.html"}, sentTo)
+                   Assert.Contains("Time for Autologger has expired.", Answer(Sub() main.txtTime.Text = "897"))
+                   Assert.False(main.ContextMenuStrip1.Enabled)
+                   main.webgoBox.Text = WritePage("after.html", "<html><body>After</body></html>")
+                   main.GoetoSiteButton.PerformClick()
+                   Assert.Equal(1, sentTo.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InstalledExplorerVersionSetsTheEmulationMode()
         UI.Run(Sub()
                    Dim main = StartForm1()
