@@ -56,6 +56,22 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub UnregisteredPersonalInfoGoesToForm1ForThisRunOnly()
+        UI.Run(Sub()
+                   Dim main = StartEmpty()
+                   Assert.Contains("Autologger is unregistered!", Answer(Sub() main.PersonalInfoToolStripMenuItem.PerformClick()))
+                   Dim info = Application.OpenForms.OfType(Of AutoLogger.Personal).Single()
+                   info.CityBox.Text = "Springfield"
+                   Assert.Contains("Please enter numbers only.", Answer(Sub() info.PhoneBox.Text = "555-1234"))
+                   Assert.Equal("5551234", info.PhoneBox.Text)
+                   Assert.Contains("your personal data has not been saved", Answer(Sub() info.Button1.PerformClick()))
+                   Assert.Equal("Springfield", main.CityBox.Text)
+                   Assert.Equal("5551234", main.PhoneBox.Text)
+                   Assert.Null(Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WrongCodeCountsOneTryAndUnlocksNothing()
         UI.Run(Sub()
                    Dim main = StartEmpty()

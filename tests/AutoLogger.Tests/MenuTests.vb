@@ -13,6 +13,48 @@ Public Class MenuTests
     End Function
 
     <Fact>
+    Public Sub AddSiteAddsOneRowToTheFourListsAndFilesButNeedsASiteName()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   Dim page = WritePage("gamma.html", "<html><body>Gamma</body></html>")
+                   Visit(main, page)
+                   main.ToolStripMenuItem1.PerformClick()
+                   Dim entry = Application.OpenForms.OfType(Of AutoLogger.DataEntry).Single()
+                   Assert.Equal(page, entry.thelink.Text)
+                   entry.theuser.Text = "cat"
+                   entry.thepassword.Text = "pc"
+                   entry.thesite.Text = ""
+                   Assert.Contains("Missing Site Name.", Answer(Sub() entry.addtolistButton.PerformClick()))
+                   Assert.Equal({"alpha", "beta"}, main.recordsite.Items.Cast(Of String))
+                   entry.thesite.Text = "gamma"
+                   entry.addtolistButton.PerformClick()
+                   Assert.False(entry.Visible)
+                   Assert.Equal({"alpha", "beta", "gamma"}, main.recordsite.Items.Cast(Of String))
+                   Assert.Equal({"alpha", "beta", "gamma"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
+                   Assert.Equal({"http://127.0.0.1/a", "http://127.0.0.1/b", page}, File.ReadAllLines("C:\Program Files\AutoLogger\Links.txt"))
+                   Assert.Equal({"ann", "bob", "cat"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
+                   Assert.Equal({"pa", "pb", "pc"}, File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteSiteRemovesTheSelectedRowFromTheFourListsAndFiles()
+        UI.Run(Sub()
+                   Dim main = StartWithSites()
+                   Assert.Contains("Please click on a site in the list first to delete it.", Answer(Sub() main.DeleteSiteToolStripMenuItem.PerformClick()))
+                   Assert.Equal({"alpha", "beta"}, main.recordsite.Items.Cast(Of String))
+                   main.recordsite.SelectedIndex = 0
+                   Assert.Contains("alpha has been deleted", Answer(Sub() main.DeleteSiteToolStripMenuItem.PerformClick()))
+                   Assert.Equal({"beta"}, main.recordsite.Items.Cast(Of String))
+                   Assert.Equal({"bob"}, main.recorduser.Items.Cast(Of String))
+                   Assert.Equal({"beta"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
+                   Assert.Equal({"http://127.0.0.1/b"}, File.ReadAllLines("C:\Program Files\AutoLogger\Links.txt"))
+                   Assert.Equal({"bob"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
+                   Assert.Equal({"pb"}, File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ShowListsReloadsTheListsAndKeepsTheFiles()
         UI.Run(Sub()
                    Dim main = StartWithSites()
