@@ -91,7 +91,10 @@ Namespace Mono.WebKit
         ' Mono's WebBrowser.Refresh is this Reload, and Mono calls Refresh to repaint the control
         ' whenever it is enabled again (after each message box). Nothing is drawn here, so a reload
         ' would only fetch the page again and send a posted form once more: it loads nothing.
+        ' Refresh has marked the control's document not ready, and only a finished load marks it
+        ' ready again, so this marks it ready: the page shown stays Web1.Document.
         Public Sub Reload() Implements INavigation.Reload
+            If ui IsNot Nothing Then GetType(System.Windows.Forms.WebBrowserBase).GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ui, True)
         End Sub
 
         Public Sub Reload(opt As ReloadOption) Implements INavigation.Reload

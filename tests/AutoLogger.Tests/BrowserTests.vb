@@ -103,6 +103,7 @@ Public Class BrowserTests
                        Dim loads = 0
                        AddHandler main.Web1.DocumentCompleted, Sub() loads += 1
                        Assert.Contains("Url Location", Answer(Sub() main.LocationToolStripMenuItem.PerformClick()))
+                       Assert.Contains("Url Location", Answer(Sub() main.LocationToolStripMenuItem.PerformClick()))
                        WaitFor(Function() loads > 0, 2)
                        Assert.Equal(0, loads)
                        Assert.Equal({"GET / ", "POST /login username=ann&pw=pa"}, server.Received)
