@@ -91,14 +91,19 @@ Namespace Mono.WebKit
         ' Mono's WebBrowser.Refresh is this Reload, and Mono calls Refresh to repaint the control
         ' whenever it is enabled again (after each message box). Nothing is drawn here, so a reload
         ' would only fetch the page again and send a posted form once more: it loads nothing.
-        ' Refresh has marked the control's document not ready, and only a finished load marks it
-        ' ready again, so this marks it ready: the page shown stays Web1.Document.
         Public Sub Reload() Implements INavigation.Reload
-            If ui IsNot Nothing Then GetType(System.Windows.Forms.WebBrowserBase).GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ui, True)
+            KeepPage()
         End Sub
 
         Public Sub Reload(opt As ReloadOption) Implements INavigation.Reload
             Reload()
+        End Sub
+
+        ' Mono's Refresh, Navigate, GoBack and so on mark the control's document not ready, and only
+        ' a finished load marks it ready again; where no load follows, this marks it ready, so the
+        ' page shown stays Web1.Document.
+        Private Sub KeepPage()
+            If ui IsNot Nothing Then GetType(System.Windows.Forms.WebBrowserBase).GetField("documentReady", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ui, True)
         End Sub
 
         Public Sub [Stop]() Implements INavigation.Stop
@@ -138,7 +143,7 @@ Namespace Mono.WebKit
         ' the events follow on the UI thread. index < 0 adds a history entry, else reloads that one.
         Private Sub Start(url As String, body As String, index As Integer)
             ' As on .NET, AllowNavigation = False keeps the page that is shown.
-            If TypeOf ui Is System.Windows.Forms.WebBrowser AndAlso Not DirectCast(ui, System.Windows.Forms.WebBrowser).AllowNavigation Then Return
+            If TypeOf ui Is System.Windows.Forms.WebBrowser AndAlso Not DirectCast(ui, System.Windows.Forms.WebBrowser).AllowNavigation Then KeepPage() : Return
             url = Absolute(url)
             Dim e As New LoadStartedEventArgs(url, "")
             CType(Handler("LoadStarted"), LoadStartedEventHandler)?.Invoke(Sender, e)

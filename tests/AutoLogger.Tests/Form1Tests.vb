@@ -80,6 +80,7 @@ Public Class Form1Tests
                    main.webgoBox.Text = WritePage("after.html", "<html><body>After</body></html>")
                    main.GoetoSiteButton.PerformClick()
                    Assert.Equal(1, sentTo.Count)
+                   main.Button1.PerformClick() ' Fill Page still reads the page that is shown
                End Sub)
     End Sub
 
