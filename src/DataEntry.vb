@@ -108,14 +108,14 @@ Public Class DataEntry
         If wnvrsn.Text = "32".ToString Then
             FileOpen(NumEntry, "C:\Program Files\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each word As Object In Form1.recordpassword.Items
-                PrintLine(NumEntry, word.ToString)
+                PrintLine(NumEntry, Form1.sealpassword(word.ToString))
             Next
             FileClose(NumEntry)
         End If
         If wnvrsn.Text = "64".ToString Then
             FileOpen(NumEntry, "C:\Program Files (x86)\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each word As Object In Form1.recordpassword.Items
-                PrintLine(NumEntry, word.ToString)
+                PrintLine(NumEntry, Form1.sealpassword(word.ToString))
             Next
             FileClose(NumEntry)
         End If

@@ -235,12 +235,12 @@ ErrHandler:
             Dim reader As New IO.StreamReader("C:\Program Files\AutoLogger\Passwords.txt")
             Dim index As Integer
             index = 0
-            ' Each line becomes one item, and the list is not cleared first, so a second call adds
-            ' the file's lines again. Line order matters because the four lists are matched by
-            ' position.
+            ' Each line, opened by openpassword, becomes one item, and the list is not cleared
+            ' first, so a second call adds the file's lines again. Line order matters because the
+            ' four lists are matched by position.
             While Not reader.EndOfStream
 
-                recordpassword.Items.Add(reader.ReadLine)
+                recordpassword.Items.Add(openpassword(reader.ReadLine))
 
             End While
             reader.Close()
@@ -253,7 +253,7 @@ ErrHandler:
             index = 0
             While Not reader.EndOfStream
 
-                recordpassword.Items.Add(reader.ReadLine)
+                recordpassword.Items.Add(openpassword(reader.ReadLine))
 
             End While
             reader.Close()

@@ -80,13 +80,35 @@ Partial Public Class Form1
             FileClose(TextWriter2)
         End If
     End Sub
+    ''' <summary>
+    ''' Seals a password for the current Windows user (DPAPI) as one line of Base64, so that
+    ''' Passwords.txt never holds it in clear text and no other account can read it.
+    ''' </summary>
+    Public Function sealpassword(ByVal password As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(password), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' Opens a line of Passwords.txt sealed by sealpassword. A line that is not sealed, as in a file
+    ''' written before passwords were sealed, is the password itself.
+    ''' </summary>
+    Public Function openpassword(ByVal line As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(line), Nothing, DataProtectionScope.CurrentUser))
+        Catch ex As FormatException
+            Return line
+        Catch ex As CryptographicException
+            Return line
+        End Try
+    End Function
+
     Public Sub passwordtext()
         If wnvrsn.Text = "32" Then
             Dim TextWriter3 As Integer = FreeFile()
             FileOpen(TextWriter3, "C:\Program Files\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each UnEPw In recordpassword.Items
 
-                PrintLine(TextWriter3, UnEPw.ToString)
+                PrintLine(TextWriter3, sealpassword(UnEPw.ToString))
 
             Next UnEPw
             FileClose(TextWriter3)
@@ -95,7 +117,7 @@ Partial Public Class Form1
             Dim TextWriter3 As Integer = FreeFile()
             FileOpen(TextWriter3, "C:\Program Files (x86)\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each UnEPw In recordpassword.Items
-                PrintLine(TextWriter3, UnEPw.ToString)
+                PrintLine(TextWriter3, sealpassword(UnEPw.ToString))
             Next UnEPw
             FileClose(TextWriter3)
         End If

@@ -150,7 +150,7 @@ Public Class ResetUsername
             FileOpen(iFile, sFilePath, OpenMode.Output)
             ' Writes each New password to file.
             For Each sInfo In Form1.recordpassword.Items
-                PrintLine(iFile, sInfo.ToString)
+                PrintLine(iFile, Form1.sealpassword(sInfo.ToString))
             Next sInfo
 
             ' Closes the file.
@@ -165,7 +165,7 @@ Public Class ResetUsername
             FileOpen(iFile, sFilePath, OpenMode.Output)
             ' Writes each New password to file.
             For Each sInfo In Form1.recordpassword.Items
-                PrintLine(iFile, sInfo.ToString)
+                PrintLine(iFile, Form1.sealpassword(sInfo.ToString))
             Next sInfo
 
             ' Closes the file.

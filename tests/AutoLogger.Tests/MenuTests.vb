@@ -12,6 +12,17 @@ Public Class MenuTests
         Return main
     End Function
 
+    ''' <summary>
+    ''' Passwords.txt holds none of the passwords in clear text, and Show Lists reads them back from it.
+    ''' </summary>
+    Private Shared Sub AssertSealed(passwords As String(), main As AutoLogger.Form1)
+        Dim lines = File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt")
+        Assert.Equal(passwords.Length, lines.Length)
+        Assert.Empty(lines.Intersect(passwords))
+        main.ToolStripMenuItem9.PerformClick()
+        Assert.Equal(passwords, main.recordpassword.Items.Cast(Of String))
+    End Sub
+
     <Fact>
     Public Sub AddSiteAddsOneRowToTheFourListsAndFilesButNeedsASiteName()
         UI.Run(Sub()
@@ -33,7 +44,7 @@ Public Class MenuTests
                    Assert.Equal({"alpha", "beta", "gamma"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
                    Assert.Equal({"http://127.0.0.1/a", "http://127.0.0.1/b", page}, File.ReadAllLines("C:\Program Files\AutoLogger\Links.txt"))
                    Assert.Equal({"ann", "bob", "cat"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
-                   Assert.Equal({"pa", "pb", "pc"}, File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt"))
+                   AssertSealed({"pa", "pb", "pc"}, main)
                End Sub)
     End Sub
 
@@ -50,7 +61,7 @@ Public Class MenuTests
                    Assert.Equal({"beta"}, File.ReadAllLines("C:\Program Files\AutoLogger\Sites.txt"))
                    Assert.Equal({"http://127.0.0.1/b"}, File.ReadAllLines("C:\Program Files\AutoLogger\Links.txt"))
                    Assert.Equal({"bob"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
-                   Assert.Equal({"pb"}, File.ReadAllLines("C:\Program Files\AutoLogger\Passwords.txt"))
+                   AssertSealed({"pb"}, main)
                End Sub)
     End Sub
 
@@ -136,7 +147,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub EditMenuRenamesTheSelectedSiteAndUserName()
+    Public Sub EditMenuRenamesTheSelectedSiteAndUserNameAndResetsItsPassword()
         UI.Run(Sub()
                    Dim main = StartWithSites()
                    Assert.Contains("No Site name selected", Answer(Sub() main.SiteNameToolStripMenuItem.PerformClick()))
@@ -155,6 +166,14 @@ Public Class MenuTests
                    reset.newuserbox.Text = "cat"
                    reset.Button1.PerformClick()
                    Assert.Equal({"cat", "bob"}, File.ReadAllLines("C:\Program Files\AutoLogger\Usernames.txt"))
+                   reset.Dispose()
+                   main.recordsite.SelectedIndex = 1
+                   main.PasswordToolStripMenuItem.PerformClick()
+                   reset = Application.OpenForms.OfType(Of AutoLogger.ResetUsername).Single()
+                   Assert.Equal("pb", reset.currentuserBox.Text)
+                   reset.newuserbox.Text = "pz"
+                   reset.Button1.PerformClick()
+                   AssertSealed({"pa", "pz"}, main)
                End Sub)
     End Sub
 
