@@ -112,7 +112,7 @@ Partial Public Class Form1
 
 
         '<-- Gets all AccessControl
-        dirSecurity.AddAccessRule(New FileSystemAccessRule("Users", FileSystemRights.FullControl, InheritanceFlags.ContainerInherit Or _
+        dirSecurity.AddAccessRule(New FileSystemAccessRule(WindowsIdentity.GetCurrent().Name, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit Or _
                                                            InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
         Folder.SetAccessControl(dirSecurity)
     End Sub
