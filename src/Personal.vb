@@ -107,7 +107,7 @@ skip:
 		' "0" stands both for nothing stored and for the index of the "U.S. State" entry, so that
 		' entry is never reselected.
 		If stateValue = 0.ToString Then Exit Sub
-		' The stored text must be a decimal index into ComboBox1.Items; for example "4" selects
+		' The stored text must be a decimal index into ComboBox1.Items; for example "5" selects
 		' California.
 		Me.ComboBox1.SelectedIndex = CInt(stateValue.ToString)
 	End Sub

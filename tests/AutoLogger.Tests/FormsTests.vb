@@ -64,9 +64,11 @@ Public Class FormsTests
                    info.CityBox.Text = "Springfield"
                    Assert.Contains("Please enter numbers only.", Answer(Sub() info.PhoneBox.Text = "555-1234"))
                    Assert.Equal("5551234", info.PhoneBox.Text)
+                   info.ComboBox1.SelectedItem = "Alabama"
                    Assert.Contains("your personal data has not been saved", Answer(Sub() info.Button1.PerformClick()))
                    Assert.Equal("Springfield", main.CityBox.Text)
                    Assert.Equal("5551234", main.PhoneBox.Text)
+                   Assert.Equal("2", main.StateBox.Text)
                    Assert.Null(Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info"))
                End Sub)
     End Sub
