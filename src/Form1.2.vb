@@ -78,9 +78,10 @@ Partial Public Class Form1
             key_name = each_entry.Key
             value = each_entry.Value
             If each_entry.Value.Contains("x86".ToString) Then
-                wnvrsn.Text = "32".ToString
-            Else
                 wnvrsn.Text = "64".ToString
+                Exit For
+            Else
+                wnvrsn.Text = "32".ToString
             End If
         Next each_entry
 

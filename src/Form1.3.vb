@@ -30,8 +30,10 @@ Partial Public Class Form1
         Dim phonelast As String = Strings.Right(PhoneBox.Text, 4)
         Dim allinputs As HtmlElementCollection
         ' First and last name joined by one space, so "Ann" and "Lee" become "Ann Lee". The
-        ' fullName fields and the generic NAME fields further down get this value.
+        ' fullName fields and the generic NAME fields further down get this value; with both
+        ' boxes empty it is empty, and those fields are left as they are.
         Dim fullname As String = FirstNameBox.Text.ToString & " " & LastnameBox.Text.ToString
+        If fullname = " " Then fullname = ""
         ' Only input elements are collected. Select lists and text areas are not touched by either
         ' pass.
         allinputs = Web1.Document.GetElementsByTagName("input")

@@ -89,6 +89,7 @@ Public Class ResetUsername
         End If
         If Me.Text = "AutoLogger Site Name Reset" Then
             Form1.recordsite.Items.Insert(SelectedListIndex, newuserbox.Text)
+            Form1.recordsite.SelectedIndex = SelectedListIndex
         End If
         If Me.Text = "AutoLogger Site Name Reset" And Form1.recordsite.SelectedIndex <> -1 Then
             voiceBox.Text = ""
