@@ -520,7 +520,7 @@ Partial Public Class Form1
         aForm11.Text = "AutoLogger Username Reset"
     End Sub
 
-    Private Sub GoetoSiteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoetoSiteButton.Click
+    Private Sub GoToSiteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToSiteButton.Click
         If Not webgoBox.Text = "" Then
             Web1.Navigate(webgoBox.Text.ToString)
         Else
@@ -554,7 +554,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub FirstnamMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstnamMenuItem.Click
+    Private Sub FirstnameMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstnameMenuItem.Click
         If FirstNameBox.Text = "" Then
             voiceBox.Text = "First name data has not been saved yet."
             MsgBox("First Name data has not been saved yet.")
@@ -576,7 +576,7 @@ Partial Public Class Form1
         voiceBox.Text = EmailBox.Text.ToString
     End Sub
 
-    Private Sub AdressoneMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdressoneMenuItem4.Click
+    Private Sub AddressoneMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddressoneMenuItem4.Click
 
         If StreetAdrBoxone.Text = "" Then
             voiceBox.Text = "Address 1 data has not been saved yet."
@@ -589,7 +589,7 @@ Partial Public Class Form1
         voiceBox.Text = StreetAdrBoxone.Text.ToString
     End Sub
 
-    Private Sub AdressoneMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddressoneMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If PoBxBox.Text = "" Then
             voiceBox.Text = "Address 2 data has not been saved yet."

@@ -286,7 +286,7 @@ Partial Public Class Form1
         SendKeys.Send("+{INSERT}")
         voiceBox.Text = "zip code " & ZipCodeBox.Text.ToString
     End Sub
-    Private Sub Passwrd_Click(sender As Object, e As EventArgs) Handles Passwrd.Click
+    Private Sub PasswordMenuItem_Click(sender As Object, e As EventArgs) Handles PasswordMenuItem.Click
 
         ' A non-empty common password takes precedence over the selected site's password.
         If ToolStripalterpass.Text <> "" Then
@@ -310,7 +310,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub UsrnameMenuItem_Click(sender As Object, e As EventArgs) Handles UsrnameMenuItem.Click
+    Private Sub UsernameMenuItem_Click(sender As Object, e As EventArgs) Handles UsernameMenuItem.Click
 
         If recorduser.SelectedIndex = -1 Then
             voiceBox.Text = "Click on a site first to select user name for site"
@@ -469,7 +469,7 @@ erroroccured:
         oVoice = Nothing
 
     End Sub
-    Private Sub StatMenuItem_Click(sender As Object, e As EventArgs) Handles StatMenuItem.Click
+    Private Sub StateMenuItem_Click(sender As Object, e As EventArgs) Handles StateMenuItem.Click
         If StateBox.Text = "" Then
             voiceBox.Text = "State data has not been saved yet."
             MsgBox("State data has not been saved yet.")
@@ -479,7 +479,7 @@ erroroccured:
         SendKeys.Send("+{INSERT}")
         voiceBox.Text = StateBox.Text.ToString
     End Sub
-    Private Sub PaisteMenuItem_Click(sender As Object, e As EventArgs) Handles PaisteMenuItem.Click
+    Private Sub PasteMenuItem_Click(sender As Object, e As EventArgs) Handles PasteMenuItem.Click
         SendKeys.Send("+{INSERT}")
     End Sub
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
@@ -497,7 +497,7 @@ erroroccured:
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs)
         Web1.GoBack()
     End Sub
-    Private Sub loginBton_Click(sender As Object, e As EventArgs) Handles loginBton.Click
+    Private Sub loginButton_Click(sender As Object, e As EventArgs) Handles loginButton.Click
         enterlogin()
     End Sub
     ''' <summary>
@@ -590,7 +590,7 @@ erroroccured:
         loadpasswords()
     End Sub
 
-    Private Sub HdeLstsMenuItem_Click(sender As Object, e As EventArgs) Handles HdeLstsMenuItem.Click
+    Private Sub HideListsMenuItem_Click(sender As Object, e As EventArgs) Handles HideListsMenuItem.Click
         If recordlink.Visible = True Then
             recordlink.Visible = False
         End If
@@ -616,7 +616,7 @@ erroroccured:
             TextBox7.Visible = False
         End If
     End Sub
-    Private Sub HidlstsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HidlstsToolStripMenuItem.Click
+    Private Sub HideListsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HideListsToolStripMenuItem.Click
         If recordlink.Visible = True Then
             recordlink.Visible = False
         End If
@@ -646,7 +646,7 @@ erroroccured:
     Private Sub webgoBox_KeyDown(sender As Object, e As KeyEventArgs) Handles webgoBox.KeyDown
         ' Pressing Enter in the address box acts as the Go button.
         If e.KeyCode = Keys.Enter Then
-            GoetoSiteButton.PerformClick()
+            GoToSiteButton.PerformClick()
         End If
     End Sub
     Private Sub webgoBox_MouseDown(sender As Object, e As MouseEventArgs) Handles webgoBox.MouseDown
@@ -677,8 +677,8 @@ erroroccured:
     Private Sub followCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles followCheckBox.CheckedChanged
 
     End Sub
-    Private Sub FllwToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FllwToolStripMenuItem.Click, FllwToolStripMenuItem.SelectedIndexChanged
-        followCheckBox.Checked = (FllwToolStripMenuItem.Text = "On")
+    Private Sub FollowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FollowToolStripMenuItem.Click, FollowToolStripMenuItem.SelectedIndexChanged
+        followCheckBox.Checked = (FollowToolStripMenuItem.Text = "On")
     End Sub
     Private Sub autoLogToolStripMenuItem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles autoLogToolStripMenuItem.SelectedIndexChanged
         AutoLogin.Checked = (autoLogToolStripMenuItem.Text = "On")
@@ -756,7 +756,7 @@ erroroccured:
     Private Sub Label18_Click(sender As Object, e As EventArgs)
 
     End Sub
-    Private Sub PaigePrintMenuItem_Click(sender As Object, e As EventArgs) Handles PaigePrintMenuItem.Click
+    Private Sub PagePrintMenuItem_Click(sender As Object, e As EventArgs) Handles PagePrintMenuItem.Click
         ' Page printing is available only while paidbox is checked.
         If paidbox.CheckState = CheckState.Unchecked Then
             voiceBox.Text = "You must register Autologger to activate page printing"
@@ -769,11 +769,11 @@ erroroccured:
         Web1.Print()
 
     End Sub
-    Private Sub AbowtMenuItem_Click(sender As Object, e As EventArgs) Handles AbowtMenuItem.Click
+    Private Sub AboutMenuItem_Click(sender As Object, e As EventArgs) Handles AboutMenuItem.Click
         Dim aboutform As New AboutBox1
         aboutform.Show()
     End Sub
-    Private Sub SorcePrintMenuItem_Click(sender As Object, e As EventArgs) Handles SorcePrintMenuItem.Click
+    Private Sub SourcePrintMenuItem_Click(sender As Object, e As EventArgs) Handles SourcePrintMenuItem.Click
 
         Dim myhtml As String = Web1.DocumentText
         Dim sourcelines As New Queue(Of String)(Split(myhtml, vbLf))
@@ -793,7 +793,7 @@ erroroccured:
     Private Sub PageSetMenuItem_Click(sender As Object, e As EventArgs) Handles PageSetMenuItem.Click
         Web1.ShowPageSetupDialog()
     End Sub
-    Private Sub PreVueMenuItem_Click(sender As Object, e As EventArgs) Handles PreVueMenuItem.Click
+    Private Sub PreviewMenuItem_Click(sender As Object, e As EventArgs) Handles PreviewMenuItem.Click
         ' Print preview has the same paidbox rule as printing.
         If paidbox.CheckState = CheckState.Unchecked Then
             voiceBox.Text = "You must register Autologger to activate page print preview"

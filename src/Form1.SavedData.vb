@@ -1043,7 +1043,7 @@ ErrHandler:
         If middlename.ToString = "0".ToString Then
             Exit Sub
         End If
-        middlenamBox.Text = middlename.ToString
+        middlenameBox.Text = middlename.ToString
     End Sub
 
     Public Sub getcounty()

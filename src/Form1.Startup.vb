@@ -15,21 +15,21 @@ Partial Public Class Form1
     Friend WithEvents emailMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PoBxBox As System.Windows.Forms.TextBox
     Friend WithEvents countybox As System.Windows.Forms.TextBox
-    Friend WithEvents middlenamBox As System.Windows.Forms.TextBox
-    Friend WithEvents Passwrd As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UsrnameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents middlenameBox As System.Windows.Forms.TextBox
+    Friend WithEvents PasswordMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsernameMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents usedBox As System.Windows.Forms.CheckBox
     Friend WithEvents firstdate As System.Windows.Forms.TextBox
     Friend WithEvents voiceBox As System.Windows.Forms.TextBox
     Friend WithEvents GoBackMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GoForwardMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents loginBton As System.Windows.Forms.Button
-    Friend WithEvents HdeLstsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HidlstsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents loginButton As System.Windows.Forms.Button
+    Friend WithEvents HideListsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HideListsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BaluneTimer As System.Windows.Forms.Timer
-    Friend WithEvents thesetngs As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents cminpswrd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommonPasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CommonUserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PersonalInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripalterpass As System.Windows.Forms.ToolStripTextBox
@@ -42,13 +42,13 @@ Partial Public Class Form1
     Friend WithEvents spacedmiddle As System.Windows.Forms.TextBox
     Friend WithEvents spacedlast As System.Windows.Forms.TextBox
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents PaigePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AbowtMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SorcePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PagePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SourcePrintMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
     Friend WithEvents PageSetMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PreVueMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents homepageMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -59,14 +59,14 @@ Partial Public Class Form1
     Friend WithEvents SiteNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UserNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StatMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PaisteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents Web1 As WebBrowser
     Friend WithEvents wnvrsn As System.Windows.Forms.TextBox
     Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
     Friend WithEvents autoLogToolStripMenuItem As ToolStripComboBox
     Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
-    Friend WithEvents FllwToolStripMenuItem As ToolStripComboBox
+    Friend WithEvents FollowToolStripMenuItem As ToolStripComboBox
 
      Public Sub AllVariables(ByVal tgt As EnvironmentVariableTarget)
         Dim each_entry As DictionaryEntry

@@ -41,28 +41,28 @@ Partial Class Form1
         Me.StartToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.DeleteSiteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HidlstsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HideListsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.thesetngs = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
         Me.autoLogToolStripMenuItem = New System.Windows.Forms.ToolStripComboBox()
-        Me.cminpswrd = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CommonPasswordToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripalterpass = New System.Windows.Forms.ToolStripTextBox()
         Me.CommonUserNameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripalteruser = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FllwToolStripMenuItem = New System.Windows.Forms.ToolStripComboBox()
+        Me.FollowToolStripMenuItem = New System.Windows.Forms.ToolStripComboBox()
         Me.PersonalInfoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.LocationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PageSetMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PreVueMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PaigePrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SorcePrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PreviewMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PagePrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SourcePrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.homepageMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewSourceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AbowtMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowHelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EnterCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OrderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -104,42 +104,42 @@ Partial Class Form1
         Me.menuEditSite = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuedituser = New System.Windows.Forms.ToolStripMenuItem()
         Me.sitedelete = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HdeLstsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HideListsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.followCheckBox = New System.Windows.Forms.CheckBox()
         Me.webgoBox = New System.Windows.Forms.TextBox()
-        Me.GoetoSiteButton = New System.Windows.Forms.Button()
+        Me.GoToSiteButton = New System.Windows.Forms.Button()
         Me.fwdButton = New System.Windows.Forms.Button()
         Me.bkwdButton = New System.Windows.Forms.Button()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.AdressoneMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddressoneMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ApartmentNumMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.CityTownMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.CountryMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.emailMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FirstnamMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FirstnameMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GoBackMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GoForwardMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LastNameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NameFullMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Passwrd = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PaisteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PasswordMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PhoneAreaCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PhoneFirstToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PhoneFullNumberMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
         Me.PhoneLastToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PostOfficeBoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.StatMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UsrnameMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StateMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UsernameMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WebsiteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ZipCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PoBxBox = New System.Windows.Forms.TextBox()
         Me.countybox = New System.Windows.Forms.TextBox()
-        Me.middlenamBox = New System.Windows.Forms.TextBox()
+        Me.middlenameBox = New System.Windows.Forms.TextBox()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.usedBox = New System.Windows.Forms.CheckBox()
         Me.firstdate = New System.Windows.Forms.TextBox()
         Me.voiceBox = New System.Windows.Forms.TextBox()
-        Me.loginBton = New System.Windows.Forms.Button()
+        Me.loginButton = New System.Windows.Forms.Button()
         Me.BaluneTimer = New System.Windows.Forms.Timer(Me.components)
         Me.spacedfirst = New System.Windows.Forms.TextBox()
         Me.spacedmiddle = New System.Windows.Forms.TextBox()
@@ -236,7 +236,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.StartToolStripMenuItem, Me.thesetngs, Me.ToolStripMenuItem2, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.StartToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ToolStripMenuItem2, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1276, 24)
@@ -295,7 +295,7 @@ Partial Class Form1
         'StartToolStripMenuItem
         '
         Me.StartToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.StartToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.DeleteSiteToolStripMenuItem, Me.HidlstsToolStripMenuItem, Me.ToolStripMenuItem9})
+        Me.StartToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.DeleteSiteToolStripMenuItem, Me.HideListsToolStripMenuItem, Me.ToolStripMenuItem9})
         Me.StartToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
         Me.StartToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Blue
         Me.StartToolStripMenuItem.Name = "StartToolStripMenuItem"
@@ -318,13 +318,13 @@ Partial Class Form1
         Me.DeleteSiteToolStripMenuItem.Size = New System.Drawing.Size(129, 22)
         Me.DeleteSiteToolStripMenuItem.Text = "Delete Site"
         '
-        'HidlstsToolStripMenuItem
+        'HideListsToolStripMenuItem
         '
-        Me.HidlstsToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.HidlstsToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.HidlstsToolStripMenuItem.Name = "HidlstsToolStripMenuItem"
-        Me.HidlstsToolStripMenuItem.Size = New System.Drawing.Size(129, 22)
-        Me.HidlstsToolStripMenuItem.Text = "Hide Lists"
+        Me.HideListsToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.HideListsToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.HideListsToolStripMenuItem.Name = "HideListsToolStripMenuItem"
+        Me.HideListsToolStripMenuItem.Size = New System.Drawing.Size(129, 22)
+        Me.HideListsToolStripMenuItem.Text = "Hide Lists"
         '
         'ToolStripMenuItem9
         '
@@ -334,14 +334,14 @@ Partial Class Form1
         Me.ToolStripMenuItem9.Size = New System.Drawing.Size(129, 22)
         Me.ToolStripMenuItem9.Text = "Show Lists"
         '
-        'thesetngs
+        'SettingsToolStripMenuItem
         '
-        Me.thesetngs.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.thesetngs.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem3, Me.cminpswrd, Me.CommonUserNameToolStripMenuItem, Me.ToolStripMenuItem4, Me.PersonalInfoToolStripMenuItem})
-        Me.thesetngs.ForeColor = System.Drawing.Color.Blue
-        Me.thesetngs.Name = "thesetngs"
-        Me.thesetngs.Size = New System.Drawing.Size(61, 20)
-        Me.thesetngs.Text = "Settings"
+        Me.SettingsToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.SettingsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem3, Me.CommonPasswordToolStripMenuItem, Me.CommonUserNameToolStripMenuItem, Me.ToolStripMenuItem4, Me.PersonalInfoToolStripMenuItem})
+        Me.SettingsToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
+        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.SettingsToolStripMenuItem.Text = "Settings"
         '
         'ToolStripMenuItem3
         '
@@ -361,14 +361,14 @@ Partial Class Form1
         Me.autoLogToolStripMenuItem.Size = New System.Drawing.Size(75, 23)
         Me.autoLogToolStripMenuItem.Text = "Select"
         '
-        'cminpswrd
+        'CommonPasswordToolStripMenuItem
         '
-        Me.cminpswrd.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.cminpswrd.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripalterpass})
-        Me.cminpswrd.ForeColor = System.Drawing.Color.Blue
-        Me.cminpswrd.Name = "cminpswrd"
-        Me.cminpswrd.Size = New System.Drawing.Size(186, 22)
-        Me.cminpswrd.Text = "Common Password"
+        Me.CommonPasswordToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.CommonPasswordToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripalterpass})
+        Me.CommonPasswordToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.CommonPasswordToolStripMenuItem.Name = "CommonPasswordToolStripMenuItem"
+        Me.CommonPasswordToolStripMenuItem.Size = New System.Drawing.Size(186, 22)
+        Me.CommonPasswordToolStripMenuItem.Text = "Common Password"
         '
         'ToolStripalterpass
         '
@@ -394,20 +394,20 @@ Partial Class Form1
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.ToolStripMenuItem4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FllwToolStripMenuItem})
+        Me.ToolStripMenuItem4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FollowToolStripMenuItem})
         Me.ToolStripMenuItem4.ForeColor = System.Drawing.Color.Blue
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(186, 22)
         Me.ToolStripMenuItem4.Text = "Follow Page"
         '
-        'FllwToolStripMenuItem
+        'FollowToolStripMenuItem
         '
-        Me.FllwToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.FllwToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.FllwToolStripMenuItem.Items.AddRange(New Object() {"Off", "On"})
-        Me.FllwToolStripMenuItem.Name = "FllwToolStripMenuItem"
-        Me.FllwToolStripMenuItem.Size = New System.Drawing.Size(75, 23)
-        Me.FllwToolStripMenuItem.Text = "Select"
+        Me.FollowToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.FollowToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.FollowToolStripMenuItem.Items.AddRange(New Object() {"Off", "On"})
+        Me.FollowToolStripMenuItem.Name = "FollowToolStripMenuItem"
+        Me.FollowToolStripMenuItem.Size = New System.Drawing.Size(75, 23)
+        Me.FollowToolStripMenuItem.Text = "Select"
         '
         'PersonalInfoToolStripMenuItem
         '
@@ -420,7 +420,7 @@ Partial Class Form1
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.ToolStripMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LocationToolStripMenuItem, Me.PageSetMenuItem, Me.PreVueMenuItem, Me.PaigePrintMenuItem, Me.SorcePrintMenuItem, Me.homepageMenuItem, Me.ViewSourceToolStripMenuItem})
+        Me.ToolStripMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LocationToolStripMenuItem, Me.PageSetMenuItem, Me.PreviewMenuItem, Me.PagePrintMenuItem, Me.SourcePrintMenuItem, Me.homepageMenuItem, Me.ViewSourceToolStripMenuItem})
         Me.ToolStripMenuItem2.ForeColor = System.Drawing.Color.Blue
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(72, 20)
@@ -442,29 +442,29 @@ Partial Class Form1
         Me.PageSetMenuItem.Size = New System.Drawing.Size(155, 22)
         Me.PageSetMenuItem.Text = "Page Set Up"
         '
-        'PreVueMenuItem
+        'PreviewMenuItem
         '
-        Me.PreVueMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.PreVueMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.PreVueMenuItem.Name = "PreVueMenuItem"
-        Me.PreVueMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.PreVueMenuItem.Text = "Print Preview"
+        Me.PreviewMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.PreviewMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.PreviewMenuItem.Name = "PreviewMenuItem"
+        Me.PreviewMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.PreviewMenuItem.Text = "Print Preview"
         '
-        'PaigePrintMenuItem
+        'PagePrintMenuItem
         '
-        Me.PaigePrintMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.PaigePrintMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.PaigePrintMenuItem.Name = "PaigePrintMenuItem"
-        Me.PaigePrintMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.PaigePrintMenuItem.Text = "Print Page"
+        Me.PagePrintMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.PagePrintMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.PagePrintMenuItem.Name = "PagePrintMenuItem"
+        Me.PagePrintMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.PagePrintMenuItem.Text = "Print Page"
         '
-        'SorcePrintMenuItem
+        'SourcePrintMenuItem
         '
-        Me.SorcePrintMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.SorcePrintMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.SorcePrintMenuItem.Name = "SorcePrintMenuItem"
-        Me.SorcePrintMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.SorcePrintMenuItem.Text = "Print Source"
+        Me.SourcePrintMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.SourcePrintMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.SourcePrintMenuItem.Name = "SourcePrintMenuItem"
+        Me.SourcePrintMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.SourcePrintMenuItem.Text = "Print Source"
         '
         'homepageMenuItem
         '
@@ -485,19 +485,19 @@ Partial Class Form1
         'HelpToolStripMenuItem
         '
         Me.HelpToolStripMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AbowtMenuItem, Me.ShowHelpToolStripMenuItem, Me.EnterCodeToolStripMenuItem, Me.OrderToolStripMenuItem})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutMenuItem, Me.ShowHelpToolStripMenuItem, Me.EnterCodeToolStripMenuItem, Me.OrderToolStripMenuItem})
         Me.HelpToolStripMenuItem.ForeColor = System.Drawing.Color.Blue
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         '
-        'AbowtMenuItem
+        'AboutMenuItem
         '
-        Me.AbowtMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
-        Me.AbowtMenuItem.ForeColor = System.Drawing.Color.Blue
-        Me.AbowtMenuItem.Name = "AbowtMenuItem"
-        Me.AbowtMenuItem.Size = New System.Drawing.Size(132, 22)
-        Me.AbowtMenuItem.Text = "About"
+        Me.AboutMenuItem.BackColor = System.Drawing.Color.DeepSkyBlue
+        Me.AboutMenuItem.ForeColor = System.Drawing.Color.Blue
+        Me.AboutMenuItem.Name = "AboutMenuItem"
+        Me.AboutMenuItem.Size = New System.Drawing.Size(132, 22)
+        Me.AboutMenuItem.Text = "About"
         '
         'ShowHelpToolStripMenuItem
         '
@@ -806,7 +806,7 @@ Partial Class Form1
         '
         'MouseMenuStrip1
         '
-        Me.MouseMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mouseaddwebsite, Me.menueditlink, Me.menueditpassword, Me.menuEditSite, Me.menuedituser, Me.sitedelete, Me.HdeLstsMenuItem})
+        Me.MouseMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Mouseaddwebsite, Me.menueditlink, Me.menueditpassword, Me.menuEditSite, Me.menuedituser, Me.sitedelete, Me.HideListsMenuItem})
         Me.MouseMenuStrip1.Name = "MouseMenuStrip1"
         Me.MouseMenuStrip1.Size = New System.Drawing.Size(175, 158)
         '
@@ -847,11 +847,11 @@ Partial Class Form1
         Me.sitedelete.Size = New System.Drawing.Size(174, 22)
         Me.sitedelete.Text = "Delete Site"
         '
-        'HdeLstsMenuItem
+        'HideListsMenuItem
         '
-        Me.HdeLstsMenuItem.Name = "HdeLstsMenuItem"
-        Me.HdeLstsMenuItem.Size = New System.Drawing.Size(174, 22)
-        Me.HdeLstsMenuItem.Text = "Hide Lists"
+        Me.HideListsMenuItem.Name = "HideListsMenuItem"
+        Me.HideListsMenuItem.Size = New System.Drawing.Size(174, 22)
+        Me.HideListsMenuItem.Text = "Hide Lists"
         '
         'followCheckBox
         '
@@ -879,17 +879,17 @@ Partial Class Form1
         Me.webgoBox.Size = New System.Drawing.Size(338, 20)
         Me.webgoBox.TabIndex = 129
         '
-        'GoetoSiteButton
+        'GoToSiteButton
         '
-        Me.GoetoSiteButton.BackColor = System.Drawing.Color.DodgerBlue
-        Me.GoetoSiteButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.25!, System.Drawing.FontStyle.Bold)
-        Me.GoetoSiteButton.ForeColor = System.Drawing.SystemColors.ButtonFace
-        Me.GoetoSiteButton.Location = New System.Drawing.Point(798, 3)
-        Me.GoetoSiteButton.Name = "GoetoSiteButton"
-        Me.GoetoSiteButton.Size = New System.Drawing.Size(75, 21)
-        Me.GoetoSiteButton.TabIndex = 130
-        Me.GoetoSiteButton.Text = "Go to Site"
-        Me.GoetoSiteButton.UseVisualStyleBackColor = False
+        Me.GoToSiteButton.BackColor = System.Drawing.Color.DodgerBlue
+        Me.GoToSiteButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.25!, System.Drawing.FontStyle.Bold)
+        Me.GoToSiteButton.ForeColor = System.Drawing.SystemColors.ButtonFace
+        Me.GoToSiteButton.Location = New System.Drawing.Point(798, 3)
+        Me.GoToSiteButton.Name = "GoToSiteButton"
+        Me.GoToSiteButton.Size = New System.Drawing.Size(75, 21)
+        Me.GoToSiteButton.TabIndex = 130
+        Me.GoToSiteButton.Text = "Go to Site"
+        Me.GoToSiteButton.UseVisualStyleBackColor = False
         '
         'fwdButton
         '
@@ -913,15 +913,15 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AdressoneMenuItem4, Me.ApartmentNumMenuItem4, Me.CityTownMenuItem4, Me.CountryMenuItem4, Me.emailMenuItem5, Me.FirstnamMenuItem, Me.GoBackMenuItem, Me.GoForwardMenuItem, Me.LastNameToolStripMenuItem, Me.NameFullMenuItem4, Me.Passwrd, Me.PaisteMenuItem, Me.PhoneAreaCodeToolStripMenuItem, Me.PhoneFirstToolStripMenuItem, Me.PhoneFullNumberMenuItem4, Me.PhoneLastToolStripMenuItem, Me.PostOfficeBoxToolStripMenuItem, Me.StatMenuItem, Me.UsrnameMenuItem, Me.WebsiteToolStripMenuItem, Me.ZipCodeToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddressoneMenuItem4, Me.ApartmentNumMenuItem4, Me.CityTownMenuItem4, Me.CountryMenuItem4, Me.emailMenuItem5, Me.FirstnameMenuItem, Me.GoBackMenuItem, Me.GoForwardMenuItem, Me.LastNameToolStripMenuItem, Me.NameFullMenuItem4, Me.PasswordMenuItem, Me.PasteMenuItem, Me.PhoneAreaCodeToolStripMenuItem, Me.PhoneFirstToolStripMenuItem, Me.PhoneFullNumberMenuItem4, Me.PhoneLastToolStripMenuItem, Me.PostOfficeBoxToolStripMenuItem, Me.StateMenuItem, Me.UsernameMenuItem, Me.WebsiteToolStripMenuItem, Me.ZipCodeToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(167, 466)
         '
-        'AdressoneMenuItem4
+        'AddressoneMenuItem4
         '
-        Me.AdressoneMenuItem4.Name = "AdressoneMenuItem4"
-        Me.AdressoneMenuItem4.Size = New System.Drawing.Size(166, 22)
-        Me.AdressoneMenuItem4.Text = "Address1"
+        Me.AddressoneMenuItem4.Name = "AddressoneMenuItem4"
+        Me.AddressoneMenuItem4.Size = New System.Drawing.Size(166, 22)
+        Me.AddressoneMenuItem4.Text = "Address1"
         '
         'ApartmentNumMenuItem4
         '
@@ -947,11 +947,11 @@ Partial Class Form1
         Me.emailMenuItem5.Size = New System.Drawing.Size(166, 22)
         Me.emailMenuItem5.Text = "Email Address"
         '
-        'FirstnamMenuItem
+        'FirstnameMenuItem
         '
-        Me.FirstnamMenuItem.Name = "FirstnamMenuItem"
-        Me.FirstnamMenuItem.Size = New System.Drawing.Size(166, 22)
-        Me.FirstnamMenuItem.Text = "First Name"
+        Me.FirstnameMenuItem.Name = "FirstnameMenuItem"
+        Me.FirstnameMenuItem.Size = New System.Drawing.Size(166, 22)
+        Me.FirstnameMenuItem.Text = "First Name"
         '
         'GoBackMenuItem
         '
@@ -977,17 +977,17 @@ Partial Class Form1
         Me.NameFullMenuItem4.Size = New System.Drawing.Size(166, 22)
         Me.NameFullMenuItem4.Text = "Name Full"
         '
-        'Passwrd
+        'PasswordMenuItem
         '
-        Me.Passwrd.Name = "Passwrd"
-        Me.Passwrd.Size = New System.Drawing.Size(166, 22)
-        Me.Passwrd.Text = "Password"
+        Me.PasswordMenuItem.Name = "PasswordMenuItem"
+        Me.PasswordMenuItem.Size = New System.Drawing.Size(166, 22)
+        Me.PasswordMenuItem.Text = "Password"
         '
-        'PaisteMenuItem
+        'PasteMenuItem
         '
-        Me.PaisteMenuItem.Name = "PaisteMenuItem"
-        Me.PaisteMenuItem.Size = New System.Drawing.Size(166, 22)
-        Me.PaisteMenuItem.Text = "Paste"
+        Me.PasteMenuItem.Name = "PasteMenuItem"
+        Me.PasteMenuItem.Size = New System.Drawing.Size(166, 22)
+        Me.PasteMenuItem.Text = "Paste"
         '
         'PhoneAreaCodeToolStripMenuItem
         '
@@ -1019,17 +1019,17 @@ Partial Class Form1
         Me.PostOfficeBoxToolStripMenuItem.Size = New System.Drawing.Size(166, 22)
         Me.PostOfficeBoxToolStripMenuItem.Text = "Post Office box"
         '
-        'StatMenuItem
+        'StateMenuItem
         '
-        Me.StatMenuItem.Name = "StatMenuItem"
-        Me.StatMenuItem.Size = New System.Drawing.Size(166, 22)
-        Me.StatMenuItem.Text = "State"
+        Me.StateMenuItem.Name = "StateMenuItem"
+        Me.StateMenuItem.Size = New System.Drawing.Size(166, 22)
+        Me.StateMenuItem.Text = "State"
         '
-        'UsrnameMenuItem
+        'UsernameMenuItem
         '
-        Me.UsrnameMenuItem.Name = "UsrnameMenuItem"
-        Me.UsrnameMenuItem.Size = New System.Drawing.Size(166, 22)
-        Me.UsrnameMenuItem.Text = "User name"
+        Me.UsernameMenuItem.Name = "UsernameMenuItem"
+        Me.UsernameMenuItem.Size = New System.Drawing.Size(166, 22)
+        Me.UsernameMenuItem.Text = "User name"
         '
         'WebsiteToolStripMenuItem
         '
@@ -1061,16 +1061,16 @@ Partial Class Form1
         Me.countybox.TabStop = False
         Me.countybox.Visible = False
         '
-        'middlenamBox
+        'middlenameBox
         '
-        Me.middlenamBox.BackColor = System.Drawing.Color.White
-        Me.middlenamBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.middlenamBox.ForeColor = System.Drawing.Color.SteelBlue
-        Me.middlenamBox.Location = New System.Drawing.Point(568, 189)
-        Me.middlenamBox.Name = "middlenamBox"
-        Me.middlenamBox.Size = New System.Drawing.Size(115, 20)
-        Me.middlenamBox.TabIndex = 135
-        Me.middlenamBox.Visible = False
+        Me.middlenameBox.BackColor = System.Drawing.Color.White
+        Me.middlenameBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.middlenameBox.ForeColor = System.Drawing.Color.SteelBlue
+        Me.middlenameBox.Location = New System.Drawing.Point(568, 189)
+        Me.middlenameBox.Name = "middlenameBox"
+        Me.middlenameBox.Size = New System.Drawing.Size(115, 20)
+        Me.middlenameBox.TabIndex = 135
+        Me.middlenameBox.Visible = False
         '
         'DateTimePicker1
         '
@@ -1111,17 +1111,17 @@ Partial Class Form1
         Me.voiceBox.TabStop = False
         Me.voiceBox.Visible = False
         '
-        'loginBton
+        'loginButton
         '
-        Me.loginBton.BackColor = System.Drawing.Color.DodgerBlue
-        Me.loginBton.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.25!, System.Drawing.FontStyle.Bold)
-        Me.loginBton.ForeColor = System.Drawing.SystemColors.ButtonFace
-        Me.loginBton.Location = New System.Drawing.Point(320, 3)
-        Me.loginBton.Name = "loginBton"
-        Me.loginBton.Size = New System.Drawing.Size(59, 21)
-        Me.loginBton.TabIndex = 142
-        Me.loginBton.Text = "Log in"
-        Me.loginBton.UseVisualStyleBackColor = False
+        Me.loginButton.BackColor = System.Drawing.Color.DodgerBlue
+        Me.loginButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.25!, System.Drawing.FontStyle.Bold)
+        Me.loginButton.ForeColor = System.Drawing.SystemColors.ButtonFace
+        Me.loginButton.Location = New System.Drawing.Point(320, 3)
+        Me.loginButton.Name = "loginButton"
+        Me.loginButton.Size = New System.Drawing.Size(59, 21)
+        Me.loginButton.TabIndex = 142
+        Me.loginButton.Text = "Log in"
+        Me.loginButton.UseVisualStyleBackColor = False
         '
         'BaluneTimer
         '
@@ -1216,7 +1216,7 @@ Partial Class Form1
         Me.Controls.Add(Me.spacedfirst)
         Me.Controls.Add(Me.voiceBox)
         Me.Controls.Add(Me.firstdate)
-        Me.Controls.Add(Me.middlenamBox)
+        Me.Controls.Add(Me.middlenameBox)
         Me.Controls.Add(Me.usedBox)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.countybox)
@@ -1226,7 +1226,7 @@ Partial Class Form1
         Me.Controls.Add(Me.localregval)
         Me.Controls.Add(Me.paidbox)
         Me.Controls.Add(Me.manualbox)
-        Me.Controls.Add(Me.loginBton)
+        Me.Controls.Add(Me.loginButton)
         Me.Controls.Add(Me.clicksubmitbutton)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.CheckBox1)
@@ -1246,7 +1246,7 @@ Partial Class Form1
         Me.Controls.Add(Me.LastnameBox)
         Me.Controls.Add(Me.FirstNameBox)
         Me.Controls.Add(Me.passwdtxtime)
-        Me.Controls.Add(Me.GoetoSiteButton)
+        Me.Controls.Add(Me.GoToSiteButton)
         Me.Controls.Add(Me.usertxttime)
         Me.Controls.Add(Me.currentIEBox)
         Me.Controls.Add(Me.Button1)

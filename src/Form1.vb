@@ -74,16 +74,16 @@ Partial Public Class Form1
     Friend WithEvents menueditlink As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents followCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents webgoBox As System.Windows.Forms.TextBox
-    Friend WithEvents GoetoSiteButton As System.Windows.Forms.Button
+    Friend WithEvents GoToSiteButton As System.Windows.Forms.Button
     Friend WithEvents fwdButton As System.Windows.Forms.Button
     Friend WithEvents bkwdButton As System.Windows.Forms.Button
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents FirstnamMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstnameMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LastNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PhoneAreaCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PhoneFirstToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PhoneLastToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AdressoneMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddressoneMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PhoneFullNumberMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ApartmentNumMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CityTownMenuItem4 As System.Windows.Forms.ToolStripMenuItem

@@ -48,9 +48,9 @@ Partial Class Personal
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.PoBxBox = New System.Windows.Forms.TextBox()
-        Me.middlenamBox = New System.Windows.Forms.TextBox()
+        Me.middlenameBox = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.provterritryBox = New System.Windows.Forms.TextBox()
+        Me.provterritoryBox = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.voiceBox = New System.Windows.Forms.TextBox()
         Me.PhoneBox = New System.Windows.Forms.TextBox()
@@ -323,15 +323,15 @@ Partial Class Personal
         Me.PoBxBox.Size = New System.Drawing.Size(82, 20)
         Me.PoBxBox.TabIndex = 5
         '
-        'middlenamBox
+        'middlenameBox
         '
-        Me.middlenamBox.BackColor = System.Drawing.Color.LightBlue
-        Me.middlenamBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.middlenamBox.ForeColor = System.Drawing.Color.SteelBlue
-        Me.middlenamBox.Location = New System.Drawing.Point(236, 52)
-        Me.middlenamBox.Name = "middlenamBox"
-        Me.middlenamBox.Size = New System.Drawing.Size(115, 20)
-        Me.middlenamBox.TabIndex = 1
+        Me.middlenameBox.BackColor = System.Drawing.Color.LightBlue
+        Me.middlenameBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.middlenameBox.ForeColor = System.Drawing.Color.SteelBlue
+        Me.middlenameBox.Location = New System.Drawing.Point(236, 52)
+        Me.middlenameBox.Name = "middlenameBox"
+        Me.middlenameBox.Size = New System.Drawing.Size(115, 20)
+        Me.middlenameBox.TabIndex = 1
         '
         'Label13
         '
@@ -344,15 +344,15 @@ Partial Class Personal
         Me.Label13.TabIndex = 28
         Me.Label13.Text = "Middle Name:"
         '
-        'provterritryBox
+        'provterritoryBox
         '
-        Me.provterritryBox.BackColor = System.Drawing.Color.LightBlue
-        Me.provterritryBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.provterritryBox.ForeColor = System.Drawing.Color.SteelBlue
-        Me.provterritryBox.Location = New System.Drawing.Point(289, 169)
-        Me.provterritryBox.Name = "provterritryBox"
-        Me.provterritryBox.Size = New System.Drawing.Size(201, 20)
-        Me.provterritryBox.TabIndex = 9
+        Me.provterritoryBox.BackColor = System.Drawing.Color.LightBlue
+        Me.provterritoryBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.provterritoryBox.ForeColor = System.Drawing.Color.SteelBlue
+        Me.provterritoryBox.Location = New System.Drawing.Point(289, 169)
+        Me.provterritoryBox.Name = "provterritoryBox"
+        Me.provterritoryBox.Size = New System.Drawing.Size(201, 20)
+        Me.provterritoryBox.TabIndex = 9
         '
         'Label14
         '
@@ -393,9 +393,9 @@ Partial Class Personal
         Me.Controls.Add(Me.PhoneBox)
         Me.Controls.Add(Me.voiceBox)
         Me.Controls.Add(Me.Label14)
-        Me.Controls.Add(Me.provterritryBox)
+        Me.Controls.Add(Me.provterritoryBox)
         Me.Controls.Add(Me.Label13)
-        Me.Controls.Add(Me.middlenamBox)
+        Me.Controls.Add(Me.middlenameBox)
         Me.Controls.Add(Me.PoBxBox)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.ComboBox1)
@@ -454,9 +454,9 @@ Partial Class Personal
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents PoBxBox As System.Windows.Forms.TextBox
-    Friend WithEvents middlenamBox As System.Windows.Forms.TextBox
+    Friend WithEvents middlenameBox As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents provterritryBox As System.Windows.Forms.TextBox
+    Friend WithEvents provterritoryBox As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents voiceBox As System.Windows.Forms.TextBox
     Friend WithEvents PhoneBox As System.Windows.Forms.TextBox

@@ -29,7 +29,7 @@ Public Class Personal
 		End If
 		If Form1.countybox.Text = "" Then
 		Else
-			Me.provterritryBox.Text = Form1.countybox.Text
+			Me.provterritoryBox.Text = Form1.countybox.Text
 		End If
 		If Form1.EmailBox.Text = "" Then
 		Else
@@ -43,9 +43,9 @@ Public Class Personal
 		Else
 			Me.LastnameBox.Text = Form1.LastnameBox.Text
 		End If
-		If Form1.middlenamBox.Text = "" Then
+		If Form1.middlenameBox.Text = "" Then
 		Else
-			Me.middlenamBox.Text = Form1.middlenamBox.Text
+			Me.middlenameBox.Text = Form1.middlenameBox.Text
 		End If
 		If Form1.PhoneBox.Text = "" Then
 		Else
@@ -79,12 +79,12 @@ Public Class Personal
 		' Every save routine follows this pattern.
 		Dim midnamteKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", True)
 		If midnamteKey Is Nothing Then midnamteKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Personal Info")
-		midnamteKey.SetValue("Middle Name", Me.middlenamBox.Text)
+		midnamteKey.SetValue("Middle Name", Me.middlenameBox.Text)
 		midnamteKey.Close()
 skip:
 		' This runs for registered and unregistered users alike, so Form1 always gets the edited
 		' value for the current session.
-		Form1.middlenamBox.Text = Me.middlenamBox.Text
+		Form1.middlenameBox.Text = Me.middlenameBox.Text
 	End Sub
 	Public Sub savecounty()
 		If Form1.paidbox.CheckState = CheckState.Unchecked Then
@@ -92,10 +92,10 @@ skip:
 		End If
 		Dim countyKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", True)
 		If countyKey Is Nothing Then countyKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Personal Info")
-		countyKey.SetValue("County", Me.provterritryBox.Text)
+		countyKey.SetValue("County", Me.provterritoryBox.Text)
 		countyKey.Close()
 skip:
-		Form1.countybox.Text = Me.provterritryBox.Text
+		Form1.countybox.Text = Me.provterritoryBox.Text
 	End Sub
 	Public Sub getthestate()
 		Dim stateValue As String

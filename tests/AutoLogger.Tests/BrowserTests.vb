@@ -80,12 +80,12 @@ Public Class BrowserTests
                        Dim main = StartWithSites(server.Url)
                        main.recordsite.SelectedIndex = 1
                        Visit(main, server.Url)
-                       main.loginBton.PerformClick()
+                       main.loginButton.PerformClick()
                        Assert.True(WaitFor(Function() server.Received.Any(Function(r) r.StartsWith("POST /login"))))
                        Assert.Equal("POST /login username=bob&pw=pb", server.Received.Last())
                        Visit(main, server.Url & "again")
                        main.ToolStripalterpass.Text = "common"
-                       main.loginBton.PerformClick()
+                       main.loginButton.PerformClick()
                        Assert.True(WaitFor(Function() server.Received.Last() = "POST /login username=bob&pw=common"))
                    End Using
                End Sub)
@@ -98,7 +98,7 @@ Public Class BrowserTests
                        Dim main = StartWithSites(server.Url)
                        main.recordsite.SelectedIndex = 0
                        Visit(main, server.Url)
-                       main.loginBton.PerformClick()
+                       main.loginButton.PerformClick()
                        Assert.True(WaitFor(Function() server.Received.Count = 2 AndAlso main.Web1.ReadyState = WebBrowserReadyState.Complete))
                        Dim loads = 0
                        AddHandler main.Web1.DocumentCompleted, Sub() loads += 1
@@ -139,7 +139,7 @@ Public Class PrintTests
                    Dim main = StartForm1()
                    main.txtTime.Text = "6"
                    Visit(main, WritePage("source.html", "<html><head><title>Printed source</title></head>" & String.Join(vbLf, Enumerable.Range(1, 80).Select(Function(n) "<p>Line " & n & "</p>")) & "</html>"))
-                   main.SorcePrintMenuItem.PerformClick()
+                   main.SourcePrintMenuItem.PerformClick()
                    Assert.True(WaitFor(Function() pdfs() > before, 20), "no PDF came out of the printer")
                End Sub)
     End Sub

@@ -28,7 +28,7 @@ Public Class Form1Tests
                        key.SetValue("City", "0")
                    End Using
                    Dim main = StartForm1()
-                   Assert.Equal("Marie", main.middlenamBox.Text)
+                   Assert.Equal("Marie", main.middlenameBox.Text)
                    Assert.Equal("Kent", main.countybox.Text)
                    ' A stored "0" counts as nothing saved.
                    Assert.Equal("", main.CityBox.Text)
@@ -78,7 +78,7 @@ Public Class Form1Tests
                    Assert.Contains("Time for Autologger has expired.", Answer(Sub() main.txtTime.Text = "897"))
                    Assert.False(main.ContextMenuStrip1.Enabled)
                    main.webgoBox.Text = WritePage("after.html", "<html><body>After</body></html>")
-                   main.GoetoSiteButton.PerformClick()
+                   main.GoToSiteButton.PerformClick()
                    Assert.Equal(1, sentTo.Count)
                    main.Button1.PerformClick() ' Fill Page still reads the page that is shown
                End Sub)
@@ -109,7 +109,7 @@ Public Class Form1Tests
         UI.Run(Sub()
                    Dim main = StartForm1()
                    main.txtTime.Text = "6"
-                   Dim shown = Answer(Sub() main.loginBton.PerformClick())
+                   Dim shown = Answer(Sub() main.loginButton.PerformClick())
                    Assert.Contains("Click on a site first", shown)
                    Assert.Contains("Click on a site first", Spoken.ToString)
                End Sub)

@@ -39,7 +39,7 @@ Public Class FormsTests
     Public Sub AboutShowsTheAssemblyInformationAndHelpExplainsTheJobs()
         UI.Run(Sub()
                    Dim main = StartEmpty()
-                   main.AbowtMenuItem.PerformClick()
+                   main.AboutMenuItem.PerformClick()
                    Dim about = Application.OpenForms.OfType(Of AutoLogger.AboutBox1).Single()
                    ' The information is the running program's: AutoLogger's when started, the test host's here.
                    Dim info = AutoLogger.My.MyProject.Application.Info

@@ -69,7 +69,7 @@ Public Class MenuTests
     Public Sub ShowListsReloadsTheListsAndKeepsTheFiles()
         UI.Run(Sub()
                    Dim main = StartWithSites()
-                   main.HidlstsToolStripMenuItem.PerformClick()
+                   main.HideListsToolStripMenuItem.PerformClick()
                    main.ToolStripMenuItem9.PerformClick()
                    Assert.True(main.recordsite.Visible)
                    Assert.Equal({"alpha", "beta"}, main.recordsite.Items.Cast(Of String))
@@ -92,7 +92,7 @@ Public Class MenuTests
                    End Using
                    Assert.Contains("Common password has been set to s3cret", Spoken.ToString)
                    main.recordsite.SelectedIndex = 1
-                   main.Passwrd.PerformClick()
+                   main.PasswordMenuItem.PerformClick()
                    Assert.Equal("s3cret", Clipboard.GetText())
                    Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\AutoLogger\\Login")
                End Sub)
@@ -106,7 +106,7 @@ Public Class MenuTests
                    End Using
                    Dim main = StartForm1()
                    Assert.Equal("joe", main.ToolStripalteruser.Text)
-                   Assert.Equal("Common Password", main.cminpswrd.Text)
+                   Assert.Equal("Common Password", main.CommonPasswordToolStripMenuItem.Text)
                    ' Typing in the box starts the count to saving it.
                    main.usrTimer.Stop()
                    main.ToolStripalteruser.Text = "jo"
@@ -120,13 +120,13 @@ Public Class MenuTests
         UI.Run(Sub()
                    Dim main = StartWithSites()
                    main.recordsite.SelectedIndex = 1
-                   main.Passwrd.PerformClick()
+                   main.PasswordMenuItem.PerformClick()
                    Assert.Equal("pb", Clipboard.GetText())
                    main.StateBox.Text = "California"
-                   main.StatMenuItem.PerformClick()
+                   main.StateMenuItem.PerformClick()
                    Assert.Equal("California", Clipboard.GetText())
                    main.StateBox.Text = ""
-                   Assert.Contains("State data has not been saved yet", Answer(Sub() main.StatMenuItem.PerformClick()))
+                   Assert.Contains("State data has not been saved yet", Answer(Sub() main.StateMenuItem.PerformClick()))
                End Sub)
     End Sub
 
@@ -139,9 +139,9 @@ Public Class MenuTests
                    Assert.False(main.manualbox.Checked)
                    main.autoLogToolStripMenuItem.SelectedItem = "Off"
                    Assert.False(main.AutoLogin.Checked)
-                   main.FllwToolStripMenuItem.SelectedItem = "On"
+                   main.FollowToolStripMenuItem.SelectedItem = "On"
                    Assert.True(main.followCheckBox.Checked)
-                   main.FllwToolStripMenuItem.SelectedItem = "Off"
+                   main.FollowToolStripMenuItem.SelectedItem = "Off"
                    Assert.False(main.followCheckBox.Checked)
                End Sub)
     End Sub

@@ -107,7 +107,7 @@ Public Module UI
     ''' <summary>Loads address in Form1's browser as the Go to Site button does and waits for the page.</summary>
     Public Sub Visit(main As AutoLogger.Form1, address As String)
         main.webgoBox.Text = address
-        main.GoetoSiteButton.PerformClick()
+        main.GoToSiteButton.PerformClick()
         Assert.True(WaitFor(Function() main.Web1.ReadyState = WebBrowserReadyState.Complete AndAlso main.Web1.Url IsNot Nothing AndAlso main.Web1.Url.ToString = address AndAlso main.webgoBox.Text = address), "page " & address & " did not load")
     End Sub
 
