@@ -380,11 +380,11 @@ ErrHandler:
         If recordsite.Items.Count = 0 Then
             Exit Sub
         End If
-        Dim siningnum As Integer
-        siningnum = recordsite.SelectedIndex
-        recordlink.SelectedIndex = siningnum
-        recordpassword.SelectedIndex = siningnum
-        recorduser.SelectedIndex = siningnum
+        Dim recordindex As Integer
+        recordindex = recordsite.SelectedIndex
+        recordlink.SelectedIndex = recordindex
+        recordpassword.SelectedIndex = recordindex
+        recorduser.SelectedIndex = recordindex
     End Sub
     ''' <summary>
     ''' SelectedItem is Nothing when nothing is selected, so a double-click on an empty list throws
@@ -419,11 +419,11 @@ ErrHandler:
             Exit Sub
         End If
 
-        Dim siningnum As Integer
-        siningnum = recordlink.SelectedIndex
-        recorduser.SelectedIndex = siningnum
-        recordpassword.SelectedIndex = siningnum
-        recordsite.SelectedIndex = siningnum
+        Dim recordindex As Integer
+        recordindex = recordlink.SelectedIndex
+        recorduser.SelectedIndex = recordindex
+        recordpassword.SelectedIndex = recordindex
+        recordsite.SelectedIndex = recordindex
     End Sub
     Private Sub recorduser_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles recorduser.MouseDoubleClick
         Dim currentin As New ResetUsername
@@ -450,11 +450,11 @@ ErrHandler:
         If recorduser.SelectedIndex = -1 Then
             Exit Sub
         End If
-        Dim siningnum As Integer
-        siningnum = recorduser.SelectedIndex
-        recordlink.SelectedIndex = siningnum
-        recordpassword.SelectedIndex = siningnum
-        recordsite.SelectedIndex = siningnum
+        Dim recordindex As Integer
+        recordindex = recorduser.SelectedIndex
+        recordlink.SelectedIndex = recordindex
+        recordpassword.SelectedIndex = recordindex
+        recordsite.SelectedIndex = recordindex
     End Sub
     Private Sub recordpassword_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles recordpassword.MouseDoubleClick
         Dim currentin As New ResetUsername
@@ -481,11 +481,11 @@ ErrHandler:
         If recordpassword.SelectedIndex = -1 Then
             Exit Sub
         End If
-        Dim siningnum As Integer
-        siningnum = recordpassword.SelectedIndex
-        recorduser.SelectedIndex = siningnum
-        recordlink.SelectedIndex = siningnum
-        recordsite.SelectedIndex = siningnum
+        Dim recordindex As Integer
+        recordindex = recordpassword.SelectedIndex
+        recorduser.SelectedIndex = recordindex
+        recordlink.SelectedIndex = recordindex
+        recordsite.SelectedIndex = recordindex
     End Sub
 
     ''' <summary>
@@ -816,8 +816,8 @@ ErrHandler:
     ''' Every get routine below follows one rule. A missing Personal Info key or value leaves its
     ''' box untouched, and a stored value of exactly "0" is treated as missing.
     ''' </summary>
-    Public Sub getwebite()
-        Dim webitedata As String
+    Public Sub getwebsite()
+        Dim websitedata As String
 
         'tests to see if key exists 
         Dim key As RegistryKey
@@ -827,12 +827,12 @@ ErrHandler:
             Exit Sub
         End If
 
-        webitedata = key.GetValue("WebSite", 0).ToString
+        websitedata = key.GetValue("WebSite", 0).ToString
         key.Close()
-        If webitedata.ToString = "0".ToString Then
+        If websitedata.ToString = "0".ToString Then
             Exit Sub
         End If
-        WebsiteBox.Text = webitedata.ToString
+        WebsiteBox.Text = websitedata.ToString
     End Sub
 
     Public Sub getemail()
@@ -1027,7 +1027,7 @@ ErrHandler:
         LastnameBox.Text = nameoffamily.ToString
     End Sub
 
-    Public Sub getmidlname()
+    Public Sub getmiddlename()
         Dim middlename As String
 
         'tests to see if key exists 

@@ -97,7 +97,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub stprrmissions()
+    Public Sub setpermissions()
         Dim pth As String = "C:\Program Files\AutoLogger"
         If wnvrsn.Text.ToString = "64".ToString Then
             pth = "C:\Program Files (x86)\AutoLogger"
@@ -121,7 +121,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         wndwtest()
-        stprrmissions()
+        setpermissions()
         checkDeviceType()
         getieversn()
 
@@ -163,13 +163,13 @@ Partial Public Class Form1
         getcountry()
         getemail()
         getfirstname()
-        getmidlname()
+        getmiddlename()
         getlastname()
         getphonenumber()
         getstreetone()
         getpobox()
         getstate()
-        getwebite()
+        getwebsite()
         getcounty()
         getzip()
         voiceBox.Text = "Welcome            to                  auto logger  " + FirstNameBox.Text

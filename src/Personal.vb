@@ -77,10 +77,10 @@ Public Class Personal
 		End If
 		' OpenSubKey returns Nothing when the key does not exist yet; CreateSubKey then makes it.
 		' Every save routine follows this pattern.
-		Dim midnamteKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", True)
-		If midnamteKey Is Nothing Then midnamteKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Personal Info")
-		midnamteKey.SetValue("Middle Name", Me.middlenameBox.Text)
-		midnamteKey.Close()
+		Dim middlenameKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\AutoLogger\\Personal Info", True)
+		If middlenameKey Is Nothing Then middlenameKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Personal Info")
+		middlenameKey.SetValue("Middle Name", Me.middlenameBox.Text)
+		middlenameKey.Close()
 skip:
 		' This runs for registered and unregistered users alike, so Form1 always gets the edited
 		' value for the current session.
