@@ -725,7 +725,7 @@ erroroccured:
     Private Sub ViewSourceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewSourceToolStripMenuItem.Click
         Dim myindexer As Integer
 
-        Dim htmlpage As New paigeofhtml
+        Dim htmlpage As New pageofhtml
         htmlpage.Show()
         htmlpage.Width = Me.Width
         htmlpage.Height = Me.Height

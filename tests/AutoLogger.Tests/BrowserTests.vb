@@ -34,7 +34,7 @@ Public Class BrowserTests
                    Assert.True(WaitFor(Function() main.webgoBox.Text = second))
                    Assert.True(WaitFor(Function() main.currentIEBox.Text = second, 2))
                    main.ViewSourceToolStripMenuItem.PerformClick()
-                   Dim source = Application.OpenForms.OfType(Of AutoLogger.paigeofhtml).Single()
+                   Dim source = Application.OpenForms.OfType(Of AutoLogger.pageofhtml).Single()
                    Assert.Contains("<title>Page B</title>", source.RichTextBox1.Text)
                    Assert.Equal(second, source.Text)
                    Assert.Contains("Url Location: " & second, Answer(Sub() main.LocationToolStripMenuItem.PerformClick()))

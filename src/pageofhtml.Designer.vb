@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class paigeofhtml
+Partial Class pageofhtml
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -33,13 +33,13 @@ Partial Class paigeofhtml
         Me.RichTextBox1.TabIndex = 0
         Me.RichTextBox1.Text = ""
         '
-        'paigeofhtml
+        'pageofhtml
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 562)
         Me.Controls.Add(Me.RichTextBox1)
-        Me.Name = "paigeofhtml"
+        Me.Name = "pageofhtml"
         Me.Text = "View Source"
         Me.ResumeLayout(False)
 
