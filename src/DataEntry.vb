@@ -5,11 +5,11 @@ Public Class DataEntry
 
     Private Sub DataEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim wssnvrsn As String
-        wssnvrsn = System.Windows.Forms.Application.StartupPath.ToString
-        If wssnvrsn.ToString.Contains("x86").ToString = True Then
-            wnvrsn.Text = "64".ToString
+        wssnvrsn = System.Windows.Forms.Application.StartupPath
+        If wssnvrsn.Contains("x86") = True Then
+            wnvrsn.Text = "64"
         Else
-            wnvrsn.Text = "32".ToString
+            wnvrsn.Text = "32"
         End If
     End Sub
 
@@ -74,9 +74,9 @@ Public Class DataEntry
         End If
 
         Form1.recordsite.Items.Add(thesite.Text)
-        Form1.recordlink.Items.Add(thelink.Text.ToString)
-        Form1.recordpassword.Items.Add(thepassword.Text.ToString)
-        Form1.recorduser.Items.Add(theuser.Text.ToString)
+        Form1.recordlink.Items.Add(thelink.Text)
+        Form1.recordpassword.Items.Add(thepassword.Text)
+        Form1.recorduser.Items.Add(theuser.Text)
         sitetext()
         linkstext()
         passwordtext()
@@ -87,14 +87,14 @@ Public Class DataEntry
     Sub usertext()
         Dim NumEntry As Integer
         NumEntry = FreeFile()
-        If wnvrsn.Text = "32".ToString Then
+        If wnvrsn.Text = "32" Then
             FileOpen(NumEntry, "C:\Program Files\AutoLogger\Usernames.txt", OpenMode.Output)
             For Each such As Object In Form1.recorduser.Items
                 PrintLine(NumEntry, such.ToString)
             Next
             FileClose(NumEntry)
         End If
-        If wnvrsn.Text = "64".ToString Then
+        If wnvrsn.Text = "64" Then
             FileOpen(NumEntry, "C:\Program Files (x86)\AutoLogger\Usernames.txt", OpenMode.Output)
             For Each such As Object In Form1.recorduser.Items
                 PrintLine(NumEntry, such.ToString)
@@ -105,14 +105,14 @@ Public Class DataEntry
     Sub passwordtext()
         Dim NumEntry As Integer
         NumEntry = FreeFile()
-        If wnvrsn.Text = "32".ToString Then
+        If wnvrsn.Text = "32" Then
             FileOpen(NumEntry, "C:\Program Files\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each word As Object In Form1.recordpassword.Items
                 PrintLine(NumEntry, Form1.sealpassword(word.ToString))
             Next
             FileClose(NumEntry)
         End If
-        If wnvrsn.Text = "64".ToString Then
+        If wnvrsn.Text = "64" Then
             FileOpen(NumEntry, "C:\Program Files (x86)\AutoLogger\Passwords.txt", OpenMode.Output)
             For Each word As Object In Form1.recordpassword.Items
                 PrintLine(NumEntry, Form1.sealpassword(word.ToString))
@@ -124,14 +124,14 @@ Public Class DataEntry
         Dim NumEntry As Integer
         NumEntry = FreeFile()
 
-        If wnvrsn.Text.ToString = "32".ToString Then
+        If wnvrsn.Text = "32" Then
             FileOpen(NumEntry, "C:\Program Files\AutoLogger\Links.txt", OpenMode.Output)
             For Each link As Object In Form1.recordlink.Items
                 PrintLine(NumEntry, link.ToString)
             Next
             FileClose(NumEntry)
         End If
-        If wnvrsn.Text.ToString = "64".ToString Then
+        If wnvrsn.Text = "64" Then
             FileOpen(NumEntry, "C:\Program Files (x86)\AutoLogger\Links.txt", OpenMode.Output)
             For Each link As Object In Form1.recordlink.Items
                 PrintLine(NumEntry, link.ToString)
@@ -142,14 +142,14 @@ Public Class DataEntry
     Sub sitetext()
         Dim NumEntry As Integer
         NumEntry = FreeFile()
-        If wnvrsn.Text.ToString = "32".ToString Then
+        If wnvrsn.Text = "32" Then
             FileOpen(NumEntry, "C:\Program Files\AutoLogger\Sites.txt", OpenMode.Output)
             For Each Site As Object In Form1.recordsite.Items
                 PrintLine(NumEntry, Site.ToString)
             Next
             FileClose(NumEntry)
         End If
-        If wnvrsn.Text.ToString = "64".ToString Then
+        If wnvrsn.Text = "64" Then
             FileOpen(NumEntry, "C:\Program Files (x86)\AutoLogger\Sites.txt", OpenMode.Output)
             For Each Site As Object In Form1.recordsite.Items
                 PrintLine(NumEntry, Site.ToString)

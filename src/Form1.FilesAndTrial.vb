@@ -17,9 +17,9 @@ Partial Public Class Form1
             strFirstname = objUserKey.GetValue("First Name", FirstNameBox.Text).ToString
             objUserKey.Close()
         End If
-        If strFirstname.ToString = "0".ToString Then
+        If strFirstname = "0" Then
         Else
-            FirstNameBox.Text = strFirstname.ToString
+            FirstNameBox.Text = strFirstname
         End If
     End Sub
     Private Sub StreetAdrBoxone_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StreetAdrBoxone.TextChanged
@@ -38,7 +38,7 @@ Partial Public Class Form1
 
         If Web1.ReadyState = WebBrowserReadyState.Complete And Not recordsite.SelectedIndex = -1 Then 'this works
 
-            voiceBox.Text = "Moving to site " & recordsite.Text.ToString
+            voiceBox.Text = "Moving to site " & recordsite.Text
             filltherest()
             If AutoLogin.Checked Then
                 pageTimer.Start()
@@ -450,7 +450,7 @@ Partial Public Class Form1
         recordpassword.Items.RemoveAt(pos)
 
 
-        MsgBox(dsitename.ToString & " has been deleted")
+        MsgBox(dsitename & " has been deleted")
 
         sitetext()
         linkstext()
@@ -522,10 +522,10 @@ Partial Public Class Form1
 
     Private Sub GoToSiteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToSiteButton.Click
         If Not webgoBox.Text = "" Then
-            Web1.Navigate(webgoBox.Text.ToString)
+            Web1.Navigate(webgoBox.Text)
         Else
             If webgoBox.Text = "" Then
-                Web1.Navigate("https://www.google.com".ToString)
+                Web1.Navigate("https://www.google.com")
             End If
         End If
     End Sub
@@ -560,9 +560,9 @@ Partial Public Class Form1
             MsgBox("First Name data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(FirstNameBox.Text.ToString)
+        Clipboard.SetText(FirstNameBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = FirstNameBox.Text.ToString
+        voiceBox.Text = FirstNameBox.Text
     End Sub
 
     Private Sub emailMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles emailMenuItem5.Click
@@ -571,9 +571,9 @@ Partial Public Class Form1
             MsgBox("Email address data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(EmailBox.Text.ToString)
+        Clipboard.SetText(EmailBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = EmailBox.Text.ToString
+        voiceBox.Text = EmailBox.Text
     End Sub
 
     Private Sub AddressoneMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddressoneMenuItem4.Click
@@ -583,10 +583,10 @@ Partial Public Class Form1
             MsgBox("Address 1 data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(StreetAdrBoxone.Text.ToString)
+        Clipboard.SetText(StreetAdrBoxone.Text)
         Application.DoEvents()
         SendKeys.Send("+{INS}")
-        voiceBox.Text = StreetAdrBoxone.Text.ToString
+        voiceBox.Text = StreetAdrBoxone.Text
     End Sub
 
     Private Sub AddressoneMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -596,7 +596,7 @@ Partial Public Class Form1
             MsgBox("Address2 data not saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(PoBxBox.Text.ToString)
+        Clipboard.SetText(PoBxBox.Text)
         SendKeys.Send("+{INSERT}")
     End Sub
 
@@ -606,9 +606,9 @@ Partial Public Class Form1
             MsgBox("Apartment Number data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(AptNumberBox.Text.ToString)
+        Clipboard.SetText(AptNumberBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = AptNumberBox.Text.ToString
+        voiceBox.Text = AptNumberBox.Text
     End Sub
 
     Private Sub CityTownMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CityTownMenuItem4.Click
@@ -617,9 +617,9 @@ Partial Public Class Form1
             MsgBox("City data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(CityBox.Text.ToString)
+        Clipboard.SetText(CityBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = CityBox.Text.ToString
+        voiceBox.Text = CityBox.Text
     End Sub
 
     Private Sub CountryMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountryMenuItem4.Click
@@ -628,9 +628,9 @@ Partial Public Class Form1
             MsgBox("Country data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(CountryBox.Text.ToString)
+        Clipboard.SetText(CountryBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = CountryBox.Text.ToString
+        voiceBox.Text = CountryBox.Text
     End Sub
 
 End Class

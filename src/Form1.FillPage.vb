@@ -24,7 +24,7 @@ Partial Public Class Form1
         ' "555-123-4567" it is "23-". Strings.Left and Strings.Right return the whole string when
         ' it is shorter than the count, so "12345" gives start "123", middle "123" and end "2345"
         ' instead of an error.
-        Dim phonemid As String = Strings.Left(phoneend.ToString, 3)
+        Dim phonemid As String = Strings.Left(phoneend, 3)
         ' This is the last four characters, "4567" for "5551234567". An empty PhoneBox leaves all
         ' four parts empty, so the split fields are cleared rather than skipped.
         Dim phonelast As String = Strings.Right(PhoneBox.Text, 4)
@@ -32,7 +32,7 @@ Partial Public Class Form1
         ' First and last name joined by one space, so "Ann" and "Lee" become "Ann Lee". The
         ' fullName fields and the generic NAME fields further down get this value; with both
         ' boxes empty it is empty, and those fields are left as they are.
-        Dim fullname As String = FirstNameBox.Text.ToString & " " & LastnameBox.Text.ToString
+        Dim fullname As String = FirstNameBox.Text & " " & LastnameBox.Text
         If fullname = " " Then fullname = ""
         ' Only input elements are collected. Select lists and text areas are not touched by either
         ' pass.
@@ -432,34 +432,34 @@ Partial Public Class Form1
             If elementID = "fullName" And fullname = "" = False Then
                 ' Single-field name inputs get the joined first and last name instead of either
                 ' part.
-                Web1.Document.All("fullName").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("fullName").SetAttribute("VALUE", fullname)
             End If
             If elementID = "full_Name" And fullname = "" = False Then
-                Web1.Document.All("full_Name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("full_Name").SetAttribute("VALUE", fullname)
             End If
             If elementID = "fullname" And fullname = "" = False Then
-                Web1.Document.All("fullname").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("fullname").SetAttribute("VALUE", fullname)
             End If
             If elementID = "full_name" And fullname = "" = False Then
-                Web1.Document.All("full_name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("full_name").SetAttribute("VALUE", fullname)
             End If
             If elementID = "full-name" And fullname = "" = False Then
-                Web1.Document.All("full-name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("full-name").SetAttribute("VALUE", fullname)
             End If
             If elementID = "FullName" And fullname = "" = False Then
-                Web1.Document.All("FullName").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("FullName").SetAttribute("VALUE", fullname)
             End If
             If elementID = "Full_Name" And fullname = "" = False Then
-                Web1.Document.All("Full_Name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("Full_Name").SetAttribute("VALUE", fullname)
             End If
             If elementID = "FULLNAME" And fullname = "" = False Then
-                Web1.Document.All("FULLNAME").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("FULLNAME").SetAttribute("VALUE", fullname)
             End If
             If elementID = "FULL_NAME" And fullname = "" = False Then
-                Web1.Document.All("FULL_NAME").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("FULL_NAME").SetAttribute("VALUE", fullname)
             End If
             If elementID = "FULL-NAME" And fullname = "" = False Then
-                Web1.Document.All("FULL-NAME").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("FULL-NAME").SetAttribute("VALUE", fullname)
             End If
             If elementID = "fvLastName" Then
                 Web1.Document.All("fvLastName").SetAttribute("VALUE", LastnameBox.Text)
@@ -523,13 +523,13 @@ Partial Public Class Form1
                 ' walked in page order, so an email input earlier on the page blocks this, while
                 ' one after it does not. This method only ever sets CheckBox1 to Checked, so a
                 ' Checked state left from before the call also blocks these fields.
-                Web1.Document.All("NAME").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("NAME").SetAttribute("VALUE", fullname)
             End If
             If elementID = "name" And fullname = "" = False And CheckBox1.CheckState = CheckState.Unchecked Then
-                Web1.Document.All("name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("name").SetAttribute("VALUE", fullname)
             End If
             If elementID = "Name" And fullname = "" = False And CheckBox1.CheckState = CheckState.Unchecked Then
-                Web1.Document.All("Name").SetAttribute("VALUE", fullname.ToString)
+                Web1.Document.All("Name").SetAttribute("VALUE", fullname)
             End If
 
             '-----------**PHONE**-----------'
@@ -583,42 +583,42 @@ Partial Public Class Form1
             End If
             If elementID = "PHONE_AREA_CODE" Then
                 ' Area-code fields get the first three characters, "555" for "5551234567".
-                Web1.Document.All("PHONE_AREA_CODE").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("PHONE_AREA_CODE").SetAttribute("VALUE", phonestart)
             End If
             If elementID = "AREA_CODE" Then
-                Web1.Document.All("AREA_CODE").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("AREA_CODE").SetAttribute("VALUE", phonestart)
             End If
             If elementID = "area_code" Then
-                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart)
             End If
             If elementID = "area_code" Then
-                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart)
             End If
             If elementID = "exchange" Then
                 ' Exchange fields get the middle three characters, "123" for "5551234567".
-                Web1.Document.All("exchange").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("exchange").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "Exchange" Then
-                Web1.Document.All("Exchange").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("Exchange").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "EXCHANGE" Then
-                Web1.Document.All("EXCHANGE").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("EXCHANGE").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "PHONE_EXCHANGE" Then
-                Web1.Document.All("PHONE_EXCHANGE").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("PHONE_EXCHANGE").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "Phone_Exchange" Then
-                Web1.Document.All("Phone_Exchange").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("Phone_Exchange").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "phone_exchange" Then
-                Web1.Document.All("phone_exchange").SetAttribute("VALUE", phonemid.ToString)
+                Web1.Document.All("phone_exchange").SetAttribute("VALUE", phonemid)
             End If
             If elementID = "PHONE_ENDING" Then
                 ' Ending fields get the last four characters, "4567" for "5551234567".
-                Web1.Document.All("PHONE_ENDING").SetAttribute("VALUE", phonelast.ToString)
+                Web1.Document.All("PHONE_ENDING").SetAttribute("VALUE", phonelast)
             End If
             If elementID = "phone_ending" Then
-                Web1.Document.All("phone_ending").SetAttribute("VALUE", phonelast.ToString)
+                Web1.Document.All("phone_ending").SetAttribute("VALUE", phonelast)
             End If
             If elementID = "sweeps_user[phone]" Then
                 ' This single phone field gets the whole PhoneBox text, not the split parts.
@@ -747,28 +747,28 @@ Partial Public Class Form1
             If elementid2 = "areacode" Then
                 ' Area-code inputs found by id get the same first three characters as the name
                 ' pass.
-                Web1.Document.All("areacode").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("areacode").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "Areacode" Then
-                Web1.Document.All("Areacode").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("Areacode").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "areaCode" Then
-                Web1.Document.All("areaCode").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("areaCode").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "AREACODE" Then
-                Web1.Document.All("AREACODE").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("AREACODE").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "area_code" Then
-                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("area_code").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "Area_code" Then
-                Web1.Document.All("Area_code").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("Area_code").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "area_Code" Then
-                Web1.Document.All("area_Code").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("area_Code").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "AREA_CODE" Then
-                Web1.Document.All("AREA_CODE").SetAttribute("VALUE", phonestart.ToString)
+                Web1.Document.All("AREA_CODE").SetAttribute("VALUE", phonestart)
             End If
             If elementid2 = "address" Then
                 Web1.Document.All("address").SetAttribute("VALUE", StreetAdrBoxone.Text)

@@ -15,13 +15,13 @@ Partial Public Class Form1
             MsgBox("Last name data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(LastnameBox.Text.ToString)
+        Clipboard.SetText(LastnameBox.Text)
         ' Shift+Insert pastes into whichever control holds focus, so the clipboard must already
         ' hold the text.
         SendKeys.Send("+{INSERT}")
         ' Assigning voiceBox.Text speaks it at once through voiceBox_TextChanged, and this handler
         ' waits until speech ends.
-        voiceBox.Text = LastnameBox.Text.ToString
+        voiceBox.Text = LastnameBox.Text
     End Sub
 
     Private Sub NameFullMenuItem4_Click(sender As Object, e As EventArgs) Handles NameFullMenuItem4.Click
@@ -41,11 +41,11 @@ Partial Public Class Form1
 
         ' This is pasted as the first name, one space, then the last name. Both parts are required
         ' above.
-        fullname = FirstNameBox.Text.ToString & " " & LastnameBox.Text.ToString
+        fullname = FirstNameBox.Text & " " & LastnameBox.Text
 
-        Clipboard.SetText(fullname.ToString)
+        Clipboard.SetText(fullname)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = fullname.ToString
+        voiceBox.Text = fullname
     End Sub
     Private Sub PhoneAreaCodeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PhoneAreaCodeToolStripMenuItem.Click
         If PhoneBox.Text = "" Then
@@ -72,19 +72,19 @@ Partial Public Class Form1
 
         ' For "2125550147" this pastes "212" and speaks and shows "2 1 2", so each digit is read
         ' singly.
-        thefirstthree = Strings.Left(PhoneBox.Text, 3).ToString
-        firstchar = Strings.Left(thefirstthree, 1).ToString
-        secondcharofarea = Strings.Right(thefirstthree, 2).ToString
-        secondcharofarea = Strings.Left(secondcharofarea, 1).ToString
-        thirdcharofarea = Strings.Right(thefirstthree, 1).ToString
+        thefirstthree = Strings.Left(PhoneBox.Text, 3)
+        firstchar = Strings.Left(thefirstthree, 1)
+        secondcharofarea = Strings.Right(thefirstthree, 2)
+        secondcharofarea = Strings.Left(secondcharofarea, 1)
+        thirdcharofarea = Strings.Right(thefirstthree, 1)
         spacedarea = firstchar & " " & secondcharofarea & " " & thirdcharofarea
-        Clipboard.SetText(thefirstthree.ToString)
+        Clipboard.SetText(thefirstthree)
         SendKeys.Send("+{INSERT}")
         ' The speech runs before spacedfirst is updated, so the label changes only after speaking
         ' finishes.
-        voiceBox.Text = spacedarea.ToString
+        voiceBox.Text = spacedarea
 
-        spacedfirst.Text = spacedarea.ToString
+        spacedfirst.Text = spacedarea
     End Sub
     Private Sub PhoneFirstToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PhoneFirstToolStripMenuItem.Click
         If PhoneBox.Text = "" Then
@@ -107,28 +107,28 @@ Partial Public Class Form1
 
         ' The last seven characters are the prefix plus the ending. For "2125550147" this is
         ' "5550147", and its first three, "555", are pasted.
-        theline = Strings.Right(PhoneBox.Text, 7).ToString
+        theline = Strings.Right(PhoneBox.Text, 7)
         Dim firstcharthreeoffirstwewnty As String
         Dim spaceddouble As String
         Dim firstchardoublefirsttwenty As String
         Dim secondcharfirstdouble As String
         Dim onlyoneleft As String
 
-        firstcharthreeoffirstwewnty = Strings.Left(theline, 3).ToString
-        Clipboard.SetText(firstcharthreeoffirstwewnty.ToString)
+        firstcharthreeoffirstwewnty = Strings.Left(theline, 3)
+        Clipboard.SetText(firstcharthreeoffirstwewnty)
 
         ' Taking the left 3 of a three-character string returns the same string. It is spoken as
         ' "5 5 5".
-        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3).ToString
-        firstchardoublefirsttwenty = Strings.Left(theline2, 1).ToString
-        secondcharfirstdouble = Strings.Right(theline2, 2).ToString
-        secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1).ToString
-        onlyoneleft = Strings.Right(theline2, 1).ToString
+        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3)
+        firstchardoublefirsttwenty = Strings.Left(theline2, 1)
+        secondcharfirstdouble = Strings.Right(theline2, 2)
+        secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1)
+        onlyoneleft = Strings.Right(theline2, 1)
         spaceddouble = firstchardoublefirsttwenty & " " & secondcharfirstdouble & " " & onlyoneleft
 
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = spaceddouble.ToString
-        spacedmiddle.Text = spaceddouble.ToString
+        voiceBox.Text = spaceddouble
+        spacedmiddle.Text = spaceddouble
     End Sub
     Private Sub PhoneLastToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PhoneLastToolStripMenuItem.Click
         If PhoneBox.Text = "" Then
@@ -154,19 +154,19 @@ Partial Public Class Form1
 
 
         ' For "2125550147" this is "0147". It is pasted as is and spoken as "0 1 4 7".
-        thelastfour = Strings.Right(PhoneBox.Text, 4).ToString
-        firstdigit = Strings.Left(thelastfour, 1).ToString
-        seconddigit = Strings.Left(thelastfour, 2).ToString
-        seconddigit = Strings.Right(seconddigit, 1).ToString
-        thirddigit = Strings.Right(thelastfour, 2).ToString
-        thirddigit = Strings.Left(thirddigit, 1).ToString
-        lastdigit = Strings.Right(thelastfour, 1).ToString
-        spacedlastfour = firstdigit & " " & seconddigit & " " & thirddigit & " " & lastdigit.ToString
+        thelastfour = Strings.Right(PhoneBox.Text, 4)
+        firstdigit = Strings.Left(thelastfour, 1)
+        seconddigit = Strings.Left(thelastfour, 2)
+        seconddigit = Strings.Right(seconddigit, 1)
+        thirddigit = Strings.Right(thelastfour, 2)
+        thirddigit = Strings.Left(thirddigit, 1)
+        lastdigit = Strings.Right(thelastfour, 1)
+        spacedlastfour = firstdigit & " " & seconddigit & " " & thirddigit & " " & lastdigit
 
-        Clipboard.SetText(thelastfour.ToString)
+        Clipboard.SetText(thelastfour)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = spacedlastfour.ToString
-        spacedlast.Text = spacedlastfour.ToString
+        voiceBox.Text = spacedlastfour
+        spacedlast.Text = spacedlastfour
     End Sub
 
     Private Sub PhoneFullNumberMenuItem4_Click(sender As Object, e As EventArgs) Handles PhoneFullNumberMenuItem4.Click
@@ -191,11 +191,11 @@ Partial Public Class Form1
         Dim secondcharofarea As String
         Dim thirdcharofarea As String
 
-        thefirstthree = Strings.Left(PhoneBox.Text, 3).ToString
-        firstchar = Strings.Left(thefirstthree, 1).ToString
-        secondcharofarea = Strings.Right(thefirstthree, 2).ToString
-        secondcharofarea = Strings.Left(secondcharofarea, 1).ToString
-        thirdcharofarea = Strings.Right(thefirstthree, 1).ToString
+        thefirstthree = Strings.Left(PhoneBox.Text, 3)
+        firstchar = Strings.Left(thefirstthree, 1)
+        secondcharofarea = Strings.Right(thefirstthree, 2)
+        secondcharofarea = Strings.Left(secondcharofarea, 1)
+        thirdcharofarea = Strings.Right(thefirstthree, 1)
         spacedarea = firstchar & " " & secondcharofarea & " " & thirdcharofarea
         spacedfirst.Text = spacedarea
 
@@ -208,16 +208,16 @@ Partial Public Class Form1
         Dim secondcharfirstdouble As String
         Dim onlyoneleft As String
 
-        theline = Strings.Right(PhoneBox.Text, 7).ToString
-        firstcharthreeoffirstwewnty = Strings.Left(theline, 3).ToString
+        theline = Strings.Right(PhoneBox.Text, 7)
+        firstcharthreeoffirstwewnty = Strings.Left(theline, 3)
 
-        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3).ToString
-        firstchardoublefirsttwenty = Strings.Left(theline2, 1).ToString
-        secondcharfirstdouble = Strings.Right(theline2, 2).ToString
-        secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1).ToString
-        onlyoneleft = Strings.Right(theline2, 1).ToString
+        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3)
+        firstchardoublefirsttwenty = Strings.Left(theline2, 1)
+        secondcharfirstdouble = Strings.Right(theline2, 2)
+        secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1)
+        onlyoneleft = Strings.Right(theline2, 1)
         spaceddouble = firstchardoublefirsttwenty & " " & secondcharfirstdouble & " " & onlyoneleft
-        spacedmiddle.Text = spaceddouble.ToString
+        spacedmiddle.Text = spaceddouble
 
         'bottom
 
@@ -229,14 +229,14 @@ Partial Public Class Form1
         Dim spacedlastfour As String
 
 
-        thelastfour = Strings.Right(PhoneBox.Text, 4).ToString
-        firstdigit = Strings.Left(thelastfour, 1).ToString
-        seconddigit = Strings.Left(thelastfour, 2).ToString
-        seconddigit = Strings.Right(seconddigit, 1).ToString
-        thirddigit = Strings.Right(thelastfour, 2).ToString
-        thirddigit = Strings.Left(thirddigit, 1).ToString
-        lastdigit = Strings.Right(thelastfour, 1).ToString
-        spacedlastfour = firstdigit & " " & seconddigit & " " & thirddigit & " " & lastdigit.ToString
+        thelastfour = Strings.Right(PhoneBox.Text, 4)
+        firstdigit = Strings.Left(thelastfour, 1)
+        seconddigit = Strings.Left(thelastfour, 2)
+        seconddigit = Strings.Right(seconddigit, 1)
+        thirddigit = Strings.Right(thelastfour, 2)
+        thirddigit = Strings.Left(thirddigit, 1)
+        lastdigit = Strings.Right(thelastfour, 1)
+        spacedlastfour = firstdigit & " " & seconddigit & " " & thirddigit & " " & lastdigit
 
         Dim firstnumber As String
         ' The area code plus the last seven characters rebuilds the whole ten-character number,
@@ -244,13 +244,13 @@ Partial Public Class Form1
         firstnumber = thefirstthree + theline
 
         ' Display and speech use the spaced form, e.g. "2 1 2 5 5 5 0 1 4 7".
-        spacedlast.Text = spacedarea.ToString & " " & spaceddouble.ToString & " " & spacedlastfour.ToString
+        spacedlast.Text = spacedarea & " " & spaceddouble & " " & spacedlastfour
         ' DoEvents repaints spacedlast before speech blocks the UI thread, and the paste below
         ' happens only after the speech ends.
         Application.DoEvents()
-        voiceBox.Text = spacedlast.Text.ToString
+        voiceBox.Text = spacedlast.Text
 
-        Clipboard.SetText(firstnumber.ToString)
+        Clipboard.SetText(firstnumber)
         SendKeys.Send("+{INSERT}")
 
     End Sub
@@ -260,11 +260,11 @@ Partial Public Class Form1
             MsgBox("PO Box data not saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(PoBxBox.Text.ToString)
+        Clipboard.SetText(PoBxBox.Text)
         SendKeys.Send("+{INSERT}")
         ' Only the spoken text carries the "P O Box" label, spelled as letters for speech. The
         ' paste is the raw value.
-        voiceBox.Text = " P O Box " & PoBxBox.Text.ToString
+        voiceBox.Text = " P O Box " & PoBxBox.Text
     End Sub
     Private Sub WebsiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WebsiteToolStripMenuItem.Click
         If WebsiteBox.Text = "" Then
@@ -272,9 +272,9 @@ Partial Public Class Form1
             MsgBox("Web site data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(WebsiteBox.Text.ToString)
+        Clipboard.SetText(WebsiteBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = " web site " & WebsiteBox.Text.ToString
+        voiceBox.Text = " web site " & WebsiteBox.Text
     End Sub
     Private Sub ZipCodeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZipCodeToolStripMenuItem.Click
         If ZipCodeBox.Text = "" Then
@@ -282,9 +282,9 @@ Partial Public Class Form1
             MsgBox("Zip Code data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(ZipCodeBox.Text.ToString)
+        Clipboard.SetText(ZipCodeBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = "zip code " & ZipCodeBox.Text.ToString
+        voiceBox.Text = "zip code " & ZipCodeBox.Text
     End Sub
     Private Sub PasswordMenuItem_Click(sender As Object, e As EventArgs) Handles PasswordMenuItem.Click
 
@@ -293,7 +293,7 @@ Partial Public Class Form1
             Clipboard.SetText(ToolStripalterpass.Text)
             Application.DoEvents()
             SendKeys.Send("+{INSERT}")
-            voiceBox.Text = "common password " & ToolStripalterpass.Text.ToString
+            voiceBox.Text = "common password " & ToolStripalterpass.Text
         Else
 
             ' SelectedIndex is -1 when no row is selected.
@@ -347,7 +347,7 @@ Partial Public Class Form1
         End If
         Dim addsite2 As New DataEntry
         addsite2.Show()
-        addsite2.thelink.Text = filteredsite.ToString
+        addsite2.thelink.Text = filteredsite
 
         If Strings.Left(Web1.Document.Url.ToString, 5) = "https" Then
         Else
@@ -420,7 +420,7 @@ Partial Public Class Form1
         recorduser.SetSelected(myusernextindex, True)
         recordpassword.SetSelected(myusernextindex, True)
 
-        MsgBox(mysitetext.ToString & " has been deleted")
+        MsgBox(mysitetext & " has been deleted")
         sitetext()
         linkstext()
         passwordtext()
@@ -450,7 +450,7 @@ erroroccured:
             If voiceBox.Text <> "" And ctProcessed = 0 Then
                 ' SpVoice.Speak with no flags is synchronous, so the code that set voiceBox.Text
                 ' waits here until the speech ends.
-                oVoice.Speak("" & voiceBox.Text.ToString)
+                oVoice.Speak("" & voiceBox.Text)
                 ctProcessed += 1
 
             End If
@@ -475,9 +475,9 @@ erroroccured:
             MsgBox("State data has not been saved yet.")
             Exit Sub
         End If
-        Clipboard.SetText(StateBox.Text.ToString)
+        Clipboard.SetText(StateBox.Text)
         SendKeys.Send("+{INSERT}")
-        voiceBox.Text = StateBox.Text.ToString
+        voiceBox.Text = StateBox.Text
     End Sub
     Private Sub PasteMenuItem_Click(sender As Object, e As EventArgs) Handles PasteMenuItem.Click
         SendKeys.Send("+{INSERT}")
@@ -731,7 +731,7 @@ erroroccured:
         htmlpage.Height = Me.Height
         ' The source window opens over the main window at the same size and position.
         htmlpage.Location = New Point(Location.X, Location.Y)
-        htmlpage.RichTextBox1.Text = Web1.DocumentText.ToString
+        htmlpage.RichTextBox1.Text = Web1.DocumentText
         ' The text box is kept slightly smaller than the window so it fits inside the frame.
         htmlpage.RichTextBox1.Width = htmlpage.Width - 15
         htmlpage.RichTextBox1.Height = htmlpage.Height - 25
@@ -814,13 +814,13 @@ erroroccured:
         ' is loaded.
         Dim hometext As String = gethome.GetValue("Page", 0).ToString
         gethome.Close()
-        If hometext.ToString = "0".ToString Then
+        If hometext = "0" Then
 
             Exit Sub
 
         Else
 
-            Web1.Navigate(hometext.ToString)
+            Web1.Navigate(hometext)
 
         End If
         Exit Sub

@@ -159,7 +159,7 @@ Partial Public Class Form1
         ' Any failure, such as a page with no state select or a non-numeric StateBox, is swallowed
         ' and the page is left unchanged.
         On Error GoTo ErrHandler
-        Dim statesolve As String = StateBox.Text.ToString
+        Dim statesolve As String = StateBox.Text
         Dim allLinks As HtmlElementCollection
         allLinks = Me.Web1.Document.GetElementsByTagName("select")
         Dim elem As HtmlElement
@@ -167,13 +167,13 @@ Partial Public Class Form1
         For Each elem In allLinks
             link = elem.GetAttribute("name").ToString
             If link = "state" Then
-                Web1.Document.All("State").SetAttribute("selectedIndex".ToString, statesolve)
+                Web1.Document.All("State").SetAttribute("selectedIndex", statesolve)
             End If
             If link = "State" Then
-                Web1.Document.All("State").SetAttribute("selectedIndex".ToString, statesolve)
+                Web1.Document.All("State").SetAttribute("selectedIndex", statesolve)
             End If
             If link = "STATE" Then
-                Web1.Document.All("State").SetAttribute("selectedIndex".ToString, statesolve)
+                Web1.Document.All("State").SetAttribute("selectedIndex", statesolve)
             End If
         Next
         Exit Sub
@@ -199,7 +199,7 @@ ErrHandler:
         key.SetValue("Username", ToolStripalteruser.Text)
         key.Close()
         If ToolStripalteruser.Text <> "" Then
-            voiceBox.Text = "Common user name has been set to " & ToolStripalteruser.Text.ToString
+            voiceBox.Text = "Common user name has been set to " & ToolStripalteruser.Text
         End If
         If ToolStripalteruser.Text = "" Then
             voiceBox.Text = "Common user name has been set to nothing"
@@ -215,10 +215,10 @@ ErrHandler:
             key = Registry.CurrentUser.CreateSubKey("SOFTWARE\\AutoLogger\\Login")
         End If
 
-        key.SetValue("Password", ToolStripalterpass.Text.ToString)
+        key.SetValue("Password", ToolStripalterpass.Text)
         key.Close()
         If ToolStripalterpass.Text <> "" Then
-            voiceBox.Text = "Common password has been set to " & ToolStripalterpass.Text.ToString
+            voiceBox.Text = "Common password has been set to " & ToolStripalterpass.Text
         End If
         If ToolStripalterpass.Text = "" Then
             voiceBox.Text = "Common password has been set to nothing"
@@ -521,7 +521,7 @@ ErrHandler:
             Exit Sub
         End If
 
-        ToolStripalterpass.Text = thepass.ToString
+        ToolStripalterpass.Text = thepass
 
     End Sub
     ''' <summary>
@@ -544,7 +544,7 @@ ErrHandler:
             Exit Sub
         End If
 
-        ToolStripalteruser.Text = theuser.ToString
+        ToolStripalteruser.Text = theuser
 
     End Sub
 
@@ -556,7 +556,7 @@ ErrHandler:
         Dim testing As Integer
         Dim testsites As String
 
-        If Microsoft.VisualBasic.Left(Web1.Document.Url.ToString, 12) = "https://www.".ToString Then
+        If Microsoft.VisualBasic.Left(Web1.Document.Url.ToString, 12) = "https://www." Then
             Dim cmdr As String
             Dim lenst As Integer
             Dim editing As Integer
@@ -571,7 +571,7 @@ ErrHandler:
             testsites = Microsoft.VisualBasic.Left(cmdr, lenst)
             stqn = New DataEntry
             stqn.Show()
-            stqn.thesite.Text = testsites.ToString
+            stqn.thesite.Text = testsites
 
             stqn.thelink.Text = Web1.Document.Url.ToString
             ' Returning here keeps the second DataEntry window below from also opening.
@@ -701,7 +701,7 @@ ErrHandler:
         recorduser.SetSelected(recordnumber, True)
         recordpassword.SetSelected(recordnumber, True)
 
-        MsgBox(smth.ToString & " has been deleted")
+        MsgBox(smth & " has been deleted")
 
         sitetext()
         linkstext()
@@ -829,10 +829,10 @@ ErrHandler:
 
         websitedata = key.GetValue("WebSite", 0).ToString
         key.Close()
-        If websitedata.ToString = "0".ToString Then
+        If websitedata = "0" Then
             Exit Sub
         End If
-        WebsiteBox.Text = websitedata.ToString
+        WebsiteBox.Text = websitedata
     End Sub
 
     Public Sub getemail()
@@ -848,10 +848,10 @@ ErrHandler:
 
         email = key.GetValue("Email", 0).ToString
         key.Close()
-        If email.ToString = "0".ToString Then
+        If email = "0" Then
             Exit Sub
         End If
-        EmailBox.Text = email.ToString
+        EmailBox.Text = email
     End Sub
 
     Public Sub getphonenumber()
@@ -867,10 +867,10 @@ ErrHandler:
 
         phonenum = key.GetValue("Phone Number", 0).ToString
         key.Close()
-        If phonenum.ToString = "0".ToString Then
+        If phonenum = "0" Then
             Exit Sub
         End If
-        PhoneBox.Text = phonenum.ToString
+        PhoneBox.Text = phonenum
     End Sub
 
     Public Sub getcountry()
@@ -886,10 +886,10 @@ ErrHandler:
 
         country = key.GetValue("Country", 0).ToString
         key.Close()
-        If country.ToString = "0".ToString Then
+        If country = "0" Then
             Exit Sub
         End If
-        CountryBox.Text = country.ToString
+        CountryBox.Text = country
     End Sub
 
     Public Sub getstate()
@@ -905,7 +905,7 @@ ErrHandler:
 
         state = key.GetValue("State", 0).ToString
         key.Close()
-        If state.ToString = "0".ToString Then
+        If state = "0" Then
             Exit Sub
         End If
         ' State is stored as a position in the Personal form's ComboBox1 list and converted to
@@ -926,10 +926,10 @@ ErrHandler:
 
         zipdata = key.GetValue("Zip Code", 0).ToString
         key.Close()
-        If zipdata.ToString = "0".ToString Then
+        If zipdata = "0" Then
             Exit Sub
         End If
-        ZipCodeBox.Text = zipdata.ToString
+        ZipCodeBox.Text = zipdata
     End Sub
 
     Public Sub getcity()
@@ -945,10 +945,10 @@ ErrHandler:
 
         citydata = key.GetValue("City", 0).ToString
         key.Close()
-        If citydata.ToString = "0".ToString Then
+        If citydata = "0" Then
             Exit Sub
         End If
-        CityBox.Text = citydata.ToString
+        CityBox.Text = citydata
     End Sub
 
     Public Sub getapartmentnumber()
@@ -964,10 +964,10 @@ ErrHandler:
 
         aptdata = key.GetValue("Apartment Number", 0).ToString
         key.Close()
-        If aptdata.ToString = "0".ToString Then
+        If aptdata = "0" Then
             Exit Sub
         End If
-        AptNumberBox.Text = aptdata.ToString
+        AptNumberBox.Text = aptdata
     End Sub
 
     Public Sub getstreetone()
@@ -983,10 +983,10 @@ ErrHandler:
 
         addonedata = key.GetValue("Street Address1", 0).ToString
         key.Close()
-        If addonedata.ToString = "0".ToString Then
+        If addonedata = "0" Then
             Exit Sub
         End If
-        StreetAdrBoxone.Text = addonedata.ToString
+        StreetAdrBoxone.Text = addonedata
     End Sub
 
     Public Sub getpobox()
@@ -1002,10 +1002,10 @@ ErrHandler:
 
         boxnumber = key.GetValue("Po Box", 0).ToString
         key.Close()
-        If boxnumber.ToString = "0".ToString Then
+        If boxnumber = "0" Then
             Exit Sub
         End If
-        PoBxBox.Text = boxnumber.ToString
+        PoBxBox.Text = boxnumber
     End Sub
 
     Public Sub getlastname()
@@ -1021,10 +1021,10 @@ ErrHandler:
 
         nameoffamily = key.GetValue("Last Name", 0).ToString
         key.Close()
-        If nameoffamily.ToString = "0".ToString Then
+        If nameoffamily = "0" Then
             Exit Sub
         End If
-        LastnameBox.Text = nameoffamily.ToString
+        LastnameBox.Text = nameoffamily
     End Sub
 
     Public Sub getmiddlename()
@@ -1040,10 +1040,10 @@ ErrHandler:
 
         middlename = key.GetValue("Middle Name", 0).ToString
         key.Close()
-        If middlename.ToString = "0".ToString Then
+        If middlename = "0" Then
             Exit Sub
         End If
-        middlenameBox.Text = middlename.ToString
+        middlenameBox.Text = middlename
     End Sub
 
     Public Sub getcounty()
@@ -1059,10 +1059,10 @@ ErrHandler:
 
         countydata = key.GetValue("County", 0).ToString
         key.Close()
-        If countydata.ToString = "0".ToString Then
+        If countydata = "0" Then
             Exit Sub
         End If
-        countybox.Text = countydata.ToString
+        countybox.Text = countydata
     End Sub
 
 End Class

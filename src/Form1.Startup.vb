@@ -77,33 +77,33 @@ Partial Public Class Form1
         For Each each_entry In Environment.GetEnvironmentVariables(tgt)
             key_name = each_entry.Key
             value = each_entry.Value
-            If each_entry.Value.Contains("x86".ToString) Then
-                wnvrsn.Text = "64".ToString
+            If each_entry.Value.Contains("x86") Then
+                wnvrsn.Text = "64"
                 Exit For
             Else
-                wnvrsn.Text = "32".ToString
+                wnvrsn.Text = "32"
             End If
         Next each_entry
 
     End Sub
     Public Sub wndwtest()
         Dim str1 As String
-        str1 = Application.StartupPath.ToString
-        If str1.ToString.Contains("x86").ToString = True Then
-            wnvrsn.Text = "64".ToString
+        str1 = Application.StartupPath
+        If str1.Contains("x86") = True Then
+            wnvrsn.Text = "64"
         Else
-            wnvrsn.Text = "32".ToString
+            wnvrsn.Text = "32"
         End If
 
     End Sub
 
     Public Sub setpermissions()
         Dim pth As String = "C:\Program Files\AutoLogger"
-        If wnvrsn.Text.ToString = "64".ToString Then
+        If wnvrsn.Text = "64" Then
             pth = "C:\Program Files (x86)\AutoLogger"
 
         End If
-        Dim Folder As New DirectoryInfo(pth.ToString) '<-- This must be the EXACT pathway of the file.
+        Dim Folder As New DirectoryInfo(pth) '<-- This must be the EXACT pathway of the file.
         Dim dirSecurity As DirectorySecurity
         Try
             dirSecurity = New DirectorySecurity(pth, AccessControlSections.All)
@@ -127,29 +127,29 @@ Partial Public Class Form1
 
         Web1.Width = Me.Width - 16
         Web1.Height = Me.Height - 62
-        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Links.txt") Then
+        If wnvrsn.Text = "32" And Not File.Exists("C:\Program Files\AutoLogger\Links.txt") Then
             File.Create("C:\Program Files\AutoLogger\Links.txt").Close()
         End If
-        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Passwords.txt") Then
+        If wnvrsn.Text = "32" And Not File.Exists("C:\Program Files\AutoLogger\Passwords.txt") Then
             File.Create("C:\Program Files\AutoLogger\Passwords.txt").Close()
         End If
-        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Sites.txt") Then
+        If wnvrsn.Text = "32" And Not File.Exists("C:\Program Files\AutoLogger\Sites.txt") Then
             File.Create("C:\Program Files\AutoLogger\Sites.txt").Close()
         End If
-        If wnvrsn.Text = "32".ToString And Not File.Exists("C:\Program Files\AutoLogger\Usernames.txt") Then
+        If wnvrsn.Text = "32" And Not File.Exists("C:\Program Files\AutoLogger\Usernames.txt") Then
             File.Create("C:\Program Files\AutoLogger\Usernames.txt").Close()
         End If
 
-        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Links.txt") Then
+        If wnvrsn.Text = "64" And Not File.Exists("C:\Program Files (x86)\AutoLogger\Links.txt") Then
             File.Create("C:\Program Files (x86)\AutoLogger\Links.txt").Close()
         End If
-        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Passwords.txt") Then
+        If wnvrsn.Text = "64" And Not File.Exists("C:\Program Files (x86)\AutoLogger\Passwords.txt") Then
             File.Create("C:\Program Files (x86)\AutoLogger\Passwords.txt").Close()
         End If
-        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Sites.txt") Then
+        If wnvrsn.Text = "64" And Not File.Exists("C:\Program Files (x86)\AutoLogger\Sites.txt") Then
             File.Create("C:\Program Files (x86)\AutoLogger\Sites.txt").Close()
         End If
-        If wnvrsn.Text = "64".ToString And Not File.Exists("C:\Program Files (x86)\AutoLogger\Usernames.txt") Then
+        If wnvrsn.Text = "64" And Not File.Exists("C:\Program Files (x86)\AutoLogger\Usernames.txt") Then
             File.Create("C:\Program Files (x86)\AutoLogger\Usernames.txt").Close()
         End If
         loadlinks()

@@ -109,7 +109,7 @@ skip:
 		If stateValue = 0.ToString Then Exit Sub
 		' The stored text must be a decimal index into ComboBox1.Items; for example "5" selects
 		' California.
-		Me.ComboBox1.SelectedIndex = CInt(stateValue.ToString)
+		Me.ComboBox1.SelectedIndex = CInt(stateValue)
 	End Sub
 
 	Public Sub savewebsite()
@@ -270,14 +270,14 @@ skip:
 		Me.savepobox()
 		Me.savewebsite()
 		Me.savezip()
-		Dim fname As String = Me.FirstNameBox.Text.ToString
+		Dim fname As String = Me.FirstNameBox.Text
 
 		' An Indeterminate paidbox passes the Unchecked tests in the save routines, so values are
 		' written, but neither message below is shown.
 		If Form1.paidbox.CheckState = CheckState.Checked Then
 			Me.voiceBox.Text = ""
-			Me.voiceBox.Text = "Thank you " & fname.ToString & " your personal data has been saved"
-			MsgBox("Thank you " & fname.ToString & ". Your personal Info has been saved!")
+			Me.voiceBox.Text = "Thank you " & fname & " your personal data has been saved"
+			MsgBox("Thank you " & fname & ". Your personal Info has been saved!")
 		End If
 		If Form1.paidbox.CheckState = CheckState.Unchecked Then
 			Me.voiceBox.Text = ""

@@ -51,7 +51,7 @@ Public Class ResetUsername
         End If
         If Me.Text = "AutoLogger Username Reset" And Form1.recordsite.SelectedIndex <> -1 Then
             voiceBox.Text = ""
-            voiceBox.Text = "User name has been changed from " & m.ToString & " to " & n.ToString & " for site " & Form1.recordsite.Text
+            voiceBox.Text = "User name has been changed from " & m & " to " & n & " for site " & Form1.recordsite.Text
         End If
         If Me.Text = "AutoLogger Username Reset" Then
             usertext()
@@ -66,7 +66,7 @@ Public Class ResetUsername
         If Me.Text = "AutoLogger Password Reset" And Form1.recordsite.SelectedIndex <> -1 Then
             voiceBox.Text = ""
 
-            voiceBox.Text = "Password has been changed from " & m.ToString & " to " & n.ToString & " for site " & Form1.recordsite.Text
+            voiceBox.Text = "Password has been changed from " & m & " to " & n & " for site " & Form1.recordsite.Text
         End If
         If Me.Text = "AutoLogger Password Reset" Then
             passwordtext()
@@ -79,7 +79,7 @@ Public Class ResetUsername
         End If
         If Me.Text = "AutoLogger Link Reset" And Form1.recordsite.SelectedIndex <> -1 Then
             voiceBox.Text = ""
-            voiceBox.Text = "Link has been changed from " & m.ToString & " to " & n.ToString & " for site " & Form1.recordsite.Text
+            voiceBox.Text = "Link has been changed from " & m & " to " & n & " for site " & Form1.recordsite.Text
         End If
         If Me.Text = "AutoLogger Link Reset" Then
             linkstext()
@@ -93,7 +93,7 @@ Public Class ResetUsername
         End If
         If Me.Text = "AutoLogger Site Name Reset" And Form1.recordsite.SelectedIndex <> -1 Then
             voiceBox.Text = ""
-            voiceBox.Text = "Site Name has been changed from " & m.ToString & " to " & n.ToString & " for site " & Form1.recordsite.Text
+            voiceBox.Text = "Site Name has been changed from " & m & " to " & n & " for site " & Form1.recordsite.Text
         End If
         If Me.Text = "AutoLogger Site Name Reset" Then
             sitetext()
