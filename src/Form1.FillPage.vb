@@ -45,7 +45,7 @@ Partial Public Class Form1
         For Each element As HtmlElement In allinputs
             ' An input with no name attribute gives an empty string here, so no branch in this
             ' pass matches it. The id pass further down exists for those inputs.
-            elementID = element.GetAttribute("name").ToString
+            elementID = element.GetAttribute("name")
             If elementID = "address" Then
                 ' The value is written through Document.All looked up by the same text, not
                 ' through the loop element. All matches on name or id and returns one element for
@@ -743,7 +743,7 @@ Partial Public Class Form1
         For Each element As HtmlElement In allinputs2
             ' An input with no id attribute gives an empty string here and matches nothing in this
             ' pass.
-            elementid2 = element.GetAttribute("id").ToString
+            elementid2 = element.GetAttribute("id")
             If elementid2 = "areacode" Then
                 ' Area-code inputs found by id get the same first three characters as the name
                 ' pass.

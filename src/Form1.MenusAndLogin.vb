@@ -523,9 +523,9 @@ erroroccured:
         Dim usernames() As String = {"username", "Username", "UserName", "USERNAME", "user_name", "userName", "user", "User", "userid", "userId", "login", "Login", "loginname", "email", "Email"}
         Dim elementID As String
         For Each element As HtmlElement In Web1.Document.GetElementsByTagName("input")
-            elementID = element.GetAttribute("name").ToString
+            elementID = element.GetAttribute("name")
             If Array.IndexOf(usernames, elementID) = -1 Then
-                elementID = element.GetAttribute("id").ToString
+                elementID = element.GetAttribute("id")
             End If
             If Array.IndexOf(usernames, elementID) <> -1 Then
                 Web1.Document.All(elementID).SetAttribute("VALUE", loginuser)

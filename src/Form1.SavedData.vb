@@ -20,133 +20,73 @@ Partial Public Class Form1
         For Each elem In allLinks
             ' GetAttribute gives an empty string when the input has no name, so unnamed inputs
             ' fall through every test.
-            link = elem.GetAttribute("name").ToString
+            link = elem.GetAttribute("name")
             If link = "ACCEPT_RULES" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
                 ' The box is looked up again by name through Document.All rather than through
                 ' elem, so the click lands on whatever All returns for that name.
-                blah.All("ACCEPT_RULES").InvokeMember("CLICK")
+                Web1.Document.All("ACCEPT_RULES").InvokeMember("CLICK")
             End If
             If link = "Accept_Rules" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("Accept_Rules").InvokeMember("CLICK")
+                Web1.Document.All("Accept_Rules").InvokeMember("CLICK")
             End If
             If link = "accept_rules" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("accept_rules").InvokeMember("CLICK")
+                Web1.Document.All("accept_rules").InvokeMember("CLICK")
             End If
             If link = "CheckAgree" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("CheckAgree").InvokeMember("CLICK")
+                Web1.Document.All("CheckAgree").InvokeMember("CLICK")
             End If
             If link = "Check_Agree" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("Check_Agree").InvokeMember("CLICK")
+                Web1.Document.All("Check_Agree").InvokeMember("CLICK")
             End If
             If link = "CHECK_AGREE" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("CHECK_AGREE").InvokeMember("CLICK")
+                Web1.Document.All("CHECK_AGREE").InvokeMember("CLICK")
             End If
             If link = "CHECKAGREE" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("CHECKAGREE").InvokeMember("CLICK")
+                Web1.Document.All("CHECKAGREE").InvokeMember("CLICK")
             End If
             If link = "checkagree" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("checkagree").InvokeMember("CLICK")
+                Web1.Document.All("checkagree").InvokeMember("CLICK")
             End If
             If link = "check_agree" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("check_agree").InvokeMember("CLICK")
+                Web1.Document.All("check_agree").InvokeMember("CLICK")
             End If
             If link = "POLICY_ACCEPT" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("POLICY_ACCEPT").InvokeMember("CLICK")
+                Web1.Document.All("POLICY_ACCEPT").InvokeMember("CLICK")
             End If
             If link = "Policy_Accept" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("Policy_Accept").InvokeMember("CLICK")
+                Web1.Document.All("Policy_Accept").InvokeMember("CLICK")
             End If
             If link = "policy_accept" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("policy_accept").InvokeMember("CLICK")
+                Web1.Document.All("policy_accept").InvokeMember("CLICK")
             End If
             If link = "policyaccept" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("policyaccept").InvokeMember("CLICK")
+                Web1.Document.All("policyaccept").InvokeMember("CLICK")
             End If
             If link = "POLICYACCEPT" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("POLICYACCEPT").InvokeMember("CLICK")
+                Web1.Document.All("POLICYACCEPT").InvokeMember("CLICK")
             End If
 
 
             If link = "siteTC" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("siteTC").InvokeMember("CLICK")
+                Web1.Document.All("siteTC").InvokeMember("CLICK")
             End If
 
             If link = "terms" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("terms").InvokeMember("CLICK")
+                Web1.Document.All("terms").InvokeMember("CLICK")
             End If
 
             If link = "termsconfirm" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("termsconfirm").InvokeMember("CLICK")
+                Web1.Document.All("termsconfirm").InvokeMember("CLICK")
             End If
             If link = "terms_confirm" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("terms_confirm").InvokeMember("CLICK")
+                Web1.Document.All("terms_confirm").InvokeMember("CLICK")
             End If
 
             If link = "Terms_Confirm" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("Terms_Confirm").InvokeMember("CLICK")
+                Web1.Document.All("Terms_Confirm").InvokeMember("CLICK")
             End If
             If link = "TERMS_CONFIRM" Then
-                Dim blah As HtmlDocument
-
-                blah = Web1.Document
-                blah.All("TERMS_CONFIRM").InvokeMember("CLICK")
+                Web1.Document.All("TERMS_CONFIRM").InvokeMember("CLICK")
             End If
         Next
 
@@ -165,7 +105,7 @@ Partial Public Class Form1
         Dim elem As HtmlElement
         Dim link As String
         For Each elem In allLinks
-            link = elem.GetAttribute("name").ToString
+            link = elem.GetAttribute("name")
             If link = "state" Then
                 Web1.Document.All("State").SetAttribute("selectedIndex", statesolve)
             End If
