@@ -53,11 +53,11 @@ Partial Public Class Form1
             MsgBox("Phone area code data has not been saved yet.")
             Exit Sub
         End If
-        Dim mylenght As Integer
-        mylenght = Len(PhoneBox.Text)
+        Dim mylength As Integer
+        mylength = Len(PhoneBox.Text)
         ' Only the length is tested, so any 10 characters pass, digits or not. The phone handlers
         ' split them as 3 area code, 3 prefix and 4 ending.
-        If mylenght <> 10 Then
+        If mylength <> 10 Then
             MsgBox("Phone number doesn't contain 10 digits total.")
             Exit Sub
         Else
@@ -92,12 +92,12 @@ Partial Public Class Form1
             MsgBox("Phone prefix data has not been saved yet.")
             Exit Sub
         End If
-        Dim mylenght As Integer
+        Dim mylength As Integer
         Dim theline As String
         Dim theline2 As String
 
-        mylenght = Len(PhoneBox.Text)
-        If mylenght <> 10 Then
+        mylength = Len(PhoneBox.Text)
+        If mylength <> 10 Then
             MsgBox("Phone number doesn't contain 10 digits total.")
             Exit Sub
         Else
@@ -108,18 +108,18 @@ Partial Public Class Form1
         ' The last seven characters are the prefix plus the ending. For "2125550147" this is
         ' "5550147", and its first three, "555", are pasted.
         theline = Strings.Right(PhoneBox.Text, 7)
-        Dim firstcharthreeoffirstwewnty As String
+        Dim firstcharthreeoffirsttwenty As String
         Dim spaceddouble As String
         Dim firstchardoublefirsttwenty As String
         Dim secondcharfirstdouble As String
         Dim onlyoneleft As String
 
-        firstcharthreeoffirstwewnty = Strings.Left(theline, 3)
-        Clipboard.SetText(firstcharthreeoffirstwewnty)
+        firstcharthreeoffirsttwenty = Strings.Left(theline, 3)
+        Clipboard.SetText(firstcharthreeoffirsttwenty)
 
         ' Taking the left 3 of a three-character string returns the same string. It is spoken as
         ' "5 5 5".
-        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3)
+        theline2 = Strings.Left(firstcharthreeoffirsttwenty, 3)
         firstchardoublefirsttwenty = Strings.Left(theline2, 1)
         secondcharfirstdouble = Strings.Right(theline2, 2)
         secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1)
@@ -136,9 +136,9 @@ Partial Public Class Form1
             MsgBox("Phone Number ending data has not been saved yet.")
             Exit Sub
         End If
-        Dim mylenght As Integer
-        mylenght = Len(PhoneBox.Text)
-        If mylenght <> 10 Then
+        Dim mylength As Integer
+        mylength = Len(PhoneBox.Text)
+        If mylength <> 10 Then
             MsgBox("Phone number doesn't contain 10 digits total.")
             Exit Sub
         Else
@@ -175,9 +175,9 @@ Partial Public Class Form1
             MsgBox("Full Phone Number data has not been saved yet.")
             Exit Sub
         End If
-        Dim mylenght As Integer
-        mylenght = Len(PhoneBox.Text)
-        If mylenght <> 10 Then
+        Dim mylength As Integer
+        mylength = Len(PhoneBox.Text)
+        If mylength <> 10 Then
             MsgBox("Phone number doesn't contain 10 digits total.")
             Exit Sub
         Else
@@ -202,16 +202,16 @@ Partial Public Class Form1
         'middle
         Dim theline As String
         Dim theline2 As String
-        Dim firstcharthreeoffirstwewnty As String
+        Dim firstcharthreeoffirsttwenty As String
         Dim spaceddouble As String
         Dim firstchardoublefirsttwenty As String
         Dim secondcharfirstdouble As String
         Dim onlyoneleft As String
 
         theline = Strings.Right(PhoneBox.Text, 7)
-        firstcharthreeoffirstwewnty = Strings.Left(theline, 3)
+        firstcharthreeoffirsttwenty = Strings.Left(theline, 3)
 
-        theline2 = Strings.Left(firstcharthreeoffirstwewnty, 3)
+        theline2 = Strings.Left(firstcharthreeoffirsttwenty, 3)
         firstchardoublefirsttwenty = Strings.Left(theline2, 1)
         secondcharfirstdouble = Strings.Right(theline2, 2)
         secondcharfirstdouble = Strings.Left(secondcharfirstdouble, 1)
