@@ -70,7 +70,7 @@ Public Class Personal
 		' The state is restored from the registry, not from Form1.StateBox.
 		Call getthestate()
 	End Sub
-	Public Sub savemidlename()
+	Public Sub savemiddlename()
 
 		If Form1.paidbox.CheckState = CheckState.Unchecked Then
 			GoTo skip
@@ -263,7 +263,7 @@ skip:
 		Me.saveemail()
 		Me.savefirstname()
 		Me.savelastname()
-		Me.savemidlename()
+		Me.savemiddlename()
 		Me.savephonenumber()
 		Me.savestate()
 		Me.savestreetone()
